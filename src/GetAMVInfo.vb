@@ -1,0 +1,14 @@
+Imports Microsoft.DirectX.AudioVideoPlayback
+Public Class GetAMVInfo
+    Private Shared Duration As String = ""
+
+
+    ''' <summary>
+    ''' Opens the file for DirectX playback and returns its Duration as text.
+    ''' </summary>
+    Public Shared Function GetDuration(ByVal fileName As String) As String
+        Dim dvplayer As Microsoft.DirectX.AudioVideoPlayback.Video
+        dvplayer = New Microsoft.DirectX.AudioVideoPlayback.Video(fileName)
+        Return dvplayer.Duration
+    End Function
+End Class
