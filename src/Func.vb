@@ -14,6 +14,7 @@ Module Func
     Public AppVersion As String = "V1.3.1 (Build 2009.8.24)"
     Public WebSupport As String = "http://www.product-home.example/amv-convert-support"
     Public WebUpdateAddress As String = "http://www.vendor-home.example/support/update/amv-converter-studio.xml"
+    Public WebReportAddress As String = "http://www.vendor-home.example/support/report/amv-converter-studio.php"
     Public WebBuy_en As String = "http://www.product-home.example/buy-amv-converter"
     Public WebBuy_fr As String = "http://www.product-home.example/fr/buy-amv-converter"
     Public WebBuy_de As String = "http://www.product-home.example/de/buy-amv-converter"
@@ -52,9 +53,10 @@ Module Func
 
     ''' <summary>
     ''' This takes the drive letter of the system folder. For example, "C:\Windows\system32" gives
-    ''' "C:\My Videos\Convert". Read_Config later replaces it with a path under the Personal folder.
+    ''' "C:\My Videos\Convert", and "C" stands in where there is no system folder. Read_Config
+    ''' later replaces it with a path under the Personal folder.
     ''' </summary>
-    Public Config_ConvertPath As String = System.Environment.SystemDirectory.Substring(0, 1) & ":\My Videos\Convert"
+    Public Config_ConvertPath As String = (System.Environment.SystemDirectory & "C").Substring(0, 1) & ":\My Videos\Convert"
     Public Config_ConvertAskDelete As Boolean = True
     Public Config_ConvertAskStop As Boolean = True
     Public Config_ConvertOpenFolder As Boolean = True

@@ -183,7 +183,7 @@ End Class
 ''' Holds the state of one conversion job. Callers set these fields before each StartConvert call,
 ''' and the crop fields are overwritten there with scaled values.
 ''' </summary>
-Module VideoConvert
+Module VideoConvertModule
     Public Convert_PID As Long = -1
     Public Convert_Stop As Boolean = False
     ''' <summary>

@@ -118,5 +118,8 @@ Public Class frmConfirmationOKonly
             Sender.findform.Location = pt
         End If
     End Sub
+    Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        mouse_offset = New Point(-e.X, -e.Y)
+    End Sub
 
 End Class

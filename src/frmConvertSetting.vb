@@ -188,6 +188,9 @@ Public Class frmConvertSetting
             Sender.findform.Location = mousePos
         End If
     End Sub
+    Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        mouse_offset = New Point(-e.X, -e.Y)
+    End Sub
 
     Private Sub LoadParm()
         Me.Init()

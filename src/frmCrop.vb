@@ -219,6 +219,9 @@ Public Class frmCrop
             Sender.findform.Location = mousePos
         End If
     End Sub
+    Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        mouse_offset = New Point(-e.X, -e.Y)
+    End Sub
 #End Region
     Private Sub btnPlay_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnPlay.MouseDown
         ' Play and pause share one button, so its image follows _playStatus in every mouse state.

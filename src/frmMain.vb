@@ -969,6 +969,10 @@ Public Class frmMain
             End If
         End If
     End Sub
+    Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        mouse_offset = New Point(-e.X, -e.Y)
+        ismove = True
+    End Sub
 
     ''' <summary>
     ''' Clicking the checkbox column header toggles between header images 0 and 1 and sets every row

@@ -105,6 +105,9 @@ Public Class frmReg
             Sender.findform.Location = loc
         End If
     End Sub
+    Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        mouse_offset = New Point(-e.X, -e.Y)
+    End Sub
 
     Private Sub btnOK_Click() Handles btnOK.MyClick
         Me.Close()
