@@ -1,0 +1,102 @@
+Imports System.IO
+Imports System.Reflection
+
+''' <summary>
+''' Starts the program's main window once for all tests, the way My.Application does, and answers
+''' the registration dialog that an unregistered start shows.
+''' </summary>
+Public Class AppFixture
+    Public Shared ReadOnly Media As String = Path.Combine(Path.GetTempPath(), "vc-tests-" & Process.GetCurrentProcess.Id)
+
+    Public Sub New()
+        Directory.CreateDirectory(Media)
+        File.Copy("config.ini", Func.Config_FileName, True)
+        Dim registration As Boolean = False
+        Ui.Answer(Of frmReg)(Sub(f)
+                                 registration = True
+                                 Ui.Click(f.稍后注册)
+                             End Sub)
+        Main.Show()
+        Ui.PumpUntil(Function() registration, 10)
+    End Sub
+
+    Public Shared ReadOnly Property Main As frmMain
+        Get
+            Return VideoConvert.My.MyProject.Forms.frmMain
+        End Get
+    End Property
+End Class
+
+<CollectionDefinition("App")>
+Public Class AppCollection
+    Implements ICollectionFixture(Of AppFixture)
+End Class
+
+Public Module Ui
+    ''' <summary>Clicks a control as the mouse does: its Click event, which the UC buttons turn into MyClick.</summary>
+    Public Sub Click(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Runs the action on the next visible form of type T, such as a modal dialog that the code under test opens.</summary>
+    Public Sub Answer(Of T As Form)(ByVal action As Action(Of T))
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim found As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible)
+                                   If found Is Nothing Then Exit Sub
+                                   timer.Stop()
+                                   action(found)
+                               End Sub
+        timer.Start()
+    End Sub
+
+    ''' <summary>Answers the next OK-only message and returns a function giving its text.</summary>
+    Public Function AnswerMessage() As Func(Of String)
+        Dim text As String = Nothing
+        Answer(Of frmConfirmationOKonly)(Sub(f)
+                                             text = f.lbl_Prompt.Text
+                                             Click(f.btnOK)
+                                         End Sub)
+        Return Function() text
+    End Function
+
+    Public Sub PumpUntil(ByVal condition As Func(Of Boolean), ByVal seconds As Integer)
+        Dim limit As Date = Now.AddSeconds(seconds)
+        While Not condition() AndAlso Now < limit
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+        Assert.True(condition(), "timed out")
+    End Sub
+
+    ''' <summary>Makes a clip with ffmpeg's test sources, e.g. ("a.avi", 6, "320x240", "-c:v mpeg4").</summary>
+    Public Function MakeClip(ByVal name As String, ByVal seconds As Integer, ByVal size As String, Optional ByVal codecs As String = "") As String
+        Dim file As String = Path.Combine(AppFixture.Media, name)
+        Dim source As String = If(size = "", "", "-f lavfi -i testsrc=size=" & size & ":rate=25 ")
+        Run("ffmpeg", "-v error -y " & source & "-f lavfi -i sine=sample_rate=44100 -t " & seconds & " " & codecs & " """ & file & """")
+        Return file
+    End Function
+
+    Public Function Run(ByVal program As String, ByVal arguments As String) As String
+        Dim p As New Process
+        p.StartInfo = New ProcessStartInfo(program, arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        p.Start()
+        Dim output As String = p.StandardOutput.ReadToEnd
+        p.WaitForExit()
+        Return output
+    End Function
+
+    ''' <summary>ffprobe's value of one entry, e.g. ("format=duration", file).</summary>
+    Public Function Probe(ByVal entry As String, ByVal file As String) As String
+        Return Run("ffprobe", "-v error -show_entries " & entry & " -of default=noprint_wrappers=1:nokey=1 """ & file & """").Trim
+    End Function
+
+    ''' <summary>Empties the queue and sets the output folder, as a user does before a new batch.</summary>
+    Public Function NewBatch() As String
+        Dim main As frmMain = AppFixture.Main
+        main._clear()
+        Dim output As String = Path.Combine(AppFixture.Media, "out" & Now.Ticks)
+        main.txtOutPath.Text = output
+        Return output
+    End Function
+End Module
