@@ -437,7 +437,7 @@ Module Func
             If duration Mod 3600 \ 60 < 0 Then
                 second = duration
             Else
-                minute = duration Mod 3600 \ 60
+                minute = (duration Mod 3600) \ 60
                 second = duration Mod 3600 Mod 60
             End If
         End If

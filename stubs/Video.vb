@@ -14,10 +14,20 @@ Namespace Microsoft.DirectX.AudioVideoPlayback
 
         Public Sub New(ByVal fileName As String)
             If Not IO.File.Exists(fileName) Then Throw New IO.FileNotFoundException(fileName)
+            Dim text As String = FFprobe("-show_entries format=duration", fileName)
+            If Not Double.TryParse(text, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, _duration) Then
+                ' An AMV header gives no length: it is the frame count over the frame rate.
+                Dim frames As String() = FFprobe("-select_streams v -count_packets -show_entries stream=nb_read_packets,r_frame_rate", fileName).Split({vbLf, "/"}, StringSplitOptions.RemoveEmptyEntries)
+                If frames.Length < 3 Then Throw New InvalidOperationException("Cannot read the length of " & fileName)
+                _duration = CDbl(frames(2)) * CDbl(frames(1)) / CDbl(frames(0))
+            End If
+        End Sub
+
+        Private Shared Function FFprobe(ByVal entries As String, ByVal fileName As String) As String
             Dim probe As New Diagnostics.Process
             With probe.StartInfo
                 .FileName = "ffprobe"
-                .Arguments = "-v error -show_entries format=duration -of default=noprint_wrappers=1:nokey=1 """ & fileName & """"
+                .Arguments = "-v error " & entries & " -of default=noprint_wrappers=1:nokey=1 """ & fileName & """"
                 .UseShellExecute = False
                 .RedirectStandardOutput = True
                 .CreateNoWindow = True
@@ -25,10 +35,8 @@ Namespace Microsoft.DirectX.AudioVideoPlayback
             probe.Start()
             Dim text As String = probe.StandardOutput.ReadToEnd.Trim
             probe.WaitForExit()
-            If Not Double.TryParse(text, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, _duration) Then
-                Throw New InvalidOperationException("Cannot read the length of " & fileName)
-            End If
-        End Sub
+            Return text
+        End Function
 
         Public ReadOnly Property Duration As Double
             Get

@@ -11,6 +11,11 @@ Public Class AppFixture
     Public Sub New()
         Directory.CreateDirectory(Media)
         File.Copy("config.ini", Func.Config_FileName, True)
+        ' The program runs its bundled encoders from its start-up folder, here the test host's.
+        For Each encoder As String In {"ZenvitorConverter.dll", "ZenvitorAMV.dll"}
+            File.Copy(encoder, Path.Combine(Application.StartupPath, encoder), True)
+            Ui.Run("chmod", "+x """ & Path.Combine(Application.StartupPath, encoder) & """")
+        Next
         Dim registration As Boolean = False
         Ui.Answer(Of frmReg)(Sub(f)
                                  registration = True
@@ -73,7 +78,7 @@ Public Module Ui
     Public Function MakeClip(ByVal name As String, ByVal seconds As Integer, ByVal size As String, Optional ByVal codecs As String = "") As String
         Dim file As String = Path.Combine(AppFixture.Media, name)
         Dim source As String = If(size = "", "", "-f lavfi -i testsrc=size=" & size & ":rate=25 ")
-        Run("ffmpeg", "-v error -y " & source & "-f lavfi -i sine=sample_rate=44100 -t " & seconds & " " & codecs & " """ & file & """")
+        Run("ffmpeg", "-nostdin -v error -y " & source & "-f lavfi -i sine=sample_rate=44100 -t " & seconds & " " & codecs & " """ & file & """")
         Return file
     End Function
 

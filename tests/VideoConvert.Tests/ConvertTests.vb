@@ -1,0 +1,123 @@
+Imports System.IO
+Imports System.Reflection
+
+<Collection("App")>
+Public Class ConvertTests
+    Private ReadOnly main As frmMain = AppFixture.Main
+
+    ''' <summary>Drops files on the list as Explorer does.</summary>
+    Private Sub Drop(ByVal ParamArray files As String())
+        Dim e As New DragEventArgs(New DataObject(DataFormats.FileDrop, files), 0, 0, 0, DragDropEffects.Link, DragDropEffects.Link)
+        GetType(Control).GetMethod("OnDragDrop", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main.ListView_Convert, {e})
+    End Sub
+
+    Private Sub ChooseProfile(ByVal index As Integer)
+        main.MyProfileShow1.Index = index
+        main.cbbFormat_SelectedIndexChanged()
+    End Sub
+
+    ''' <summary>Clicks Convert, answers the trial note and waits for the batch to end.</summary>
+    Private Sub ConvertAll()
+        Ui.Answer(Of frmConvertNote)(Sub(f) Ui.Click(f.btnLater))
+        Ui.Click(main.btnConvert)
+        Ui.PumpUntil(Function() Not main.isConverting, 120)
+    End Sub
+
+    Private Function Row(ByVal i As Integer) As ConvertParm
+        Return FuncConvert.myConvertParm(CInt(main.ListView_Convert.Items(i).Tag))
+    End Function
+
+    <Fact>
+    Public Sub AddFilesProbesEachFile()
+        Ui.NewBatch()
+        Dim clip As String = Ui.MakeClip("add.avi", 6, "320x240", "-c:v mpeg4")
+        Dim amv As String = Ui.MakeClip("add.amv", 3, "160x128", "-c:v amv -pix_fmt yuvj420p -c:a adpcm_ima_amv -ar 22050 -ac 1 -block_size 882 -r 25")
+        Dim bad As String = Path.Combine(AppFixture.Media, "bad.avi")
+        File.WriteAllText(bad, "not a video")
+        Dim message = Ui.AnswerMessage()
+        Drop(clip, bad, Path.Combine(AppFixture.Media, "note.txt"))
+        ' AMV files are not taken by drag and drop; the Add dialog hands them on.
+        main.AddFiles(amv)
+        Assert.Equal(Lang.ErrorMessage_frmMain_AddFiles.Trim, message())
+        With main.ListView_Convert
+            Assert.Equal(2, .Items.Count)
+            Assert.Equal("add.avi", .Items(0).SubItems(Position_Convert_FileName).Text)
+            Assert.Equal("00:00:06", .Items(0).SubItems(Position_Convert_Duratiion).Text)
+            Assert.Equal("add.amv", .Items(0).SubItems(Position_Convert_OutputFile).Text)
+            Assert.True(.Items(0).SubItems(Position_Convert_Checked).Checked)
+            Assert.Equal(320, Row(0).Width)
+            Assert.False(.Items(1).SubItems(Position_Convert_Checked).Checked)
+            ' An AMV row cannot be checked: the click is undone with a message.
+            message = Ui.AnswerMessage()
+            .Items(1).SubItems(Position_Convert_Checked).Checked = True
+            Assert.False(.Items(1).SubItems(Position_Convert_Checked).Checked)
+            Assert.Contains("only support preview", message())
+        End With
+        Assert.Equal(Lang.InfoMessage_frmMain_TaskCount & "2", main.lblJobs.Text)
+    End Sub
+
+    <Fact>
+    Public Sub RemoveAndClearAskFirst()
+        Ui.NewBatch()
+        Dim clip As String = Ui.MakeClip("remove.avi", 2, "320x240", "-c:v mpeg4")
+        Drop(clip, clip, clip)
+        main.ListView_Convert.Items(1).Selected = True
+        FuncConvert.SelectedItemIndex = 1
+        Ui.Answer(Of frmConfirmationYesNo)(Sub(f) Ui.Click(f.btnNo))
+        main.Remove()
+        Assert.Equal(3, main.ListView_Convert.Items.Count)
+        Ui.Answer(Of frmConfirmationYesNo)(Sub(f)
+                                               f.CheckBox_notaskme.Checked = True
+                                               Ui.Click(f.btnYes)
+                                           End Sub)
+        main.Remove()
+        Assert.Equal(2, main.ListView_Convert.Items.Count)
+        Assert.False(Func.Config_ConvertAskDelete)
+        main.Clear()
+        Assert.Equal(0, main.ListView_Convert.Items.Count)
+        Func.Config_ConvertAskDelete = True
+    End Sub
+
+    <Fact>
+    Public Sub ConvertWritesEachCheckedRow()
+        Dim output As String = Ui.NewBatch()
+        Func.Config_ConvertOpenFolder = False
+        Drop(Ui.MakeClip("conv1.avi", 6, "320x240", "-c:v mpeg4"), Ui.MakeClip("conv2.avi", 4, "352x288", "-c:v mpeg4"))
+        ChooseProfile(0)
+        ConvertAll()
+        For Each name As String In {"conv1.amv", "conv2.amv"}
+            Dim file As String = Path.Combine(output, name)
+            Assert.Equal("amv" & vbLf & "adpcm_ima_amv", Ui.Probe("stream=codec_name", file).Replace(vbCrLf, vbLf))
+        Next
+        ' Unregistered: 30 % of each length is converted, so 6 s gives 2 s.
+        Assert.Equal("complete", Row(0).Video_ConvertStatus)
+        Assert.False(main.ListView_Convert.Items(0).SubItems(Position_Convert_Checked).Checked)
+        ' A general profile: H.264 MP4 at 640x480.
+        main.ListView_Convert.Items(0).SubItems(Position_Convert_Checked).Checked = True
+        ChooseProfile(3)
+        ConvertAll()
+        Dim mp4 As String = Path.Combine(output, "conv1.mp4")
+        Assert.Equal("h264" & vbLf & "640" & vbLf & "480", Ui.Probe("stream=codec_name,width,height -select_streams v", mp4).Replace(vbCrLf, vbLf))
+        Assert.Equal(2.0, CDbl(Ui.Probe("format=duration", mp4)), 0)
+        Assert.False(File.Exists(Path.Combine(output, "conv2.mp4")))
+        Assert.Equal(Lang.btnStart, main.lblStartStop.Text)
+    End Sub
+
+    <Fact>
+    Public Sub StopEndsTheRunningEncoder()
+        Dim output As String = Ui.NewBatch()
+        Func.Config_ConvertOpenFolder = False
+        Drop(Ui.MakeClip("long.avi", 200, "320x240", "-c:v mpeg4"))
+        ChooseProfile(17)
+        Ui.Answer(Of frmConvertNote)(Sub(f) Ui.Click(f.btnLater))
+        Ui.Click(main.btnConvert)
+        Ui.PumpUntil(Function() VideoConvertModule.Convert_PID <> -1, 30)
+        Dim pid As Integer = VideoConvertModule.Convert_PID
+        Ui.Answer(Of frmConfirmationYesNo)(Sub(f) Ui.Click(f.btnYes))
+        Ui.Click(main.btnConvert)
+        Ui.PumpUntil(Function() main.lblStartStop.Text = Lang.btnStart, 30)
+        Assert.Throws(Of ArgumentException)(Sub() Process.GetProcessById(pid))
+        Assert.Equal(-1, VideoConvertModule.Convert_PID)
+        Assert.NotEqual("complete", Row(0).Video_ConvertStatus)
+    End Sub
+End Class
