@@ -82,10 +82,12 @@ Public Class ConvertTests
     Public Sub ConvertWritesEachCheckedRow()
         Dim output As String = Ui.NewBatch()
         Func.Config_ConvertOpenFolder = False
-        Drop(Ui.MakeClip("conv1.avi", 6, "320x240", "-c:v mpeg4"), Ui.MakeClip("conv2.avi", 4, "352x288", "-c:v mpeg4"))
+        Drop(Ui.MakeClip("conv1.avi", 6, "320x240", "-c:v mpeg4"), Ui.MakeClip("conv2.avi", 4, "352x288", "-c:v mpeg4"), Ui.MakeClip("conv3.mov", 4, "320x240", "-c:v mpeg4 -c:a aac"))
         ChooseProfile(0)
         ConvertAll()
-        For Each name As String In {"conv1.amv", "conv2.amv"}
+        ' The MOV row goes through profile 4 (WMV) first; that file is removed afterwards.
+        Assert.False(File.Exists(Path.Combine(output, "conv3.amv.wmv")))
+        For Each name As String In {"conv1.amv", "conv2.amv", "conv3.amv"}
             Dim file As String = Path.Combine(output, name)
             Assert.Equal("amv" & vbLf & "adpcm_ima_amv", Ui.Probe("stream=codec_name", file).Replace(vbCrLf, vbLf))
         Next
