@@ -8,10 +8,9 @@ Public Class StartTests
         Assert.True(main.Visible)
         Assert.Equal(21, FuncConvert.mySetting.Length)
         Assert.Equal("amv", FuncConvert.mySetting(0).Setting_ExtName)
-        Assert.Equal(FormatCat.AMV, main.MyProfileShow1.Format)
-        Assert.Equal("Advance Media Video (.amv)", main.MyProfileShow1.Title)
+        Dim output As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\My Videos\Convert"
+        Assert.Equal({"Advance Media Video (.amv)", "AMV", output}, AppFixture.Started)
         Assert.Equal(1060, Func.AppID)
-        Assert.Equal(Func.Config_ConvertPath, main.txtOutPath.Text)
         Assert.Equal(8, main.ListView_Convert.Columns.Count)
         Assert.False(VideoConverterStudio.软件是否注册)
     End Sub

@@ -23,7 +23,11 @@ Public Class AppFixture
                              End Sub)
         Main.Show()
         Ui.PumpUntil(Function() registration, 10)
+        Started = {Main.MyProfileShow1.Title, Main.MyProfileShow1.Format.ToString, Main.txtOutPath.Text}
     End Sub
+
+    ''' <summary>The profile title, category and output folder that the main window showed at start.</summary>
+    Public Shared Started As String()
 
     Public Shared ReadOnly Property Main As frmMain
         Get
