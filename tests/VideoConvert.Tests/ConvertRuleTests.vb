@@ -3,54 +3,24 @@ Imports System.Reflection
 
 <Collection("App")>
 Public Class ConvertRuleTests
-    Private Const Job As Integer = 1024
-
-    ''' <summary>
-    ''' Builds the command line of one job as _StartConvert1 prepares it. The input does not exist,
-    ''' so the encoder ends at once.
-    ''' </summary>
-    Private Function CommandLine(ByVal profile As Integer, Optional ByVal isAudio As Boolean = False, Optional ByVal length As Integer = 100,
-                                 Optional ByVal crop As Short = 0, Optional ByVal height As Integer = 350) As String
-        FuncConvert.myConvertParm(Job) = New ConvertParm
-        VideoConvertModule.Convert_myConvertParmID = Job
-        VideoConvertModule.Convert_StatusPic = New PictureBox
-        VideoConvertModule.Convert_ProgressBar = New MG.Controls.BarLib.iBar
-        VideoConvertModule.Convert_OutputInfomation = New Label
-        VideoConvertModule.Convert_Parm_ID = profile
-        VideoConvertModule.Convert_InputFile = Path.Combine(AppFixture.Media, "missing.avi")
-        VideoConvertModule.Convert_OutputFile = Path.Combine(AppFixture.Media, "rule.out")
-        VideoConvertModule.Convert_IsAudio = isAudio
-        VideoConvertModule.Convert_TotalDuration = 100
-        VideoConvertModule.Convert_TrimmedLength = length
-        VideoConvertModule.Convert_TrimmedStartTime = "00:00:10"
-        VideoConvertModule.Convert_CropTop = crop
-        VideoConvertModule.Convert_CropBottom = crop
-        VideoConvertModule.Convert_CropLeft = crop
-        VideoConvertModule.Convert_CropRight = crop
-        VideoConvertModule.Convert_Video_Height = height
-        VideoConvertModule.Convert_Video_Width = 640
-        VideoConvertModule.StartConvert()
-        Return VideoConvertModule.Convert_Parm_Str
-    End Function
-
     <Fact>
     Public Sub AmvQualityAndTrim()
         Dim amv As ConvertSetting = FuncConvert.mySetting(0)
         Dim quality As String = amv.Setting_VideoBitRate
         Try
             amv.Setting_VideoBitRate = "Medium"
-            Dim line As String = CommandLine(0, length:=30)
+            Dim line As String = Ui.CommandLine(0, length:=30)
             Assert.Contains(" -qmin 4 -qmax 4 ", line)
             Assert.Contains("  -ar 22050 -ac 1 ", line)
             Assert.Contains(" -ss 00:00:10 -t 30 ", line)
             amv.Setting_VideoBitRate = "Low"
-            Assert.Contains(" -qmin 5 -qmax 5 ", CommandLine(0))
+            Assert.Contains(" -qmin 5 -qmax 5 ", Ui.CommandLine(0))
             amv.Setting_VideoBitRate = "Best"
-            line = CommandLine(0)
+            line = Ui.CommandLine(0)
             Assert.Contains(" -qmin 3 -qmax 3 ", line)
             Assert.DoesNotContain(" -ss ", line)
             ' MTV is encoded under the output name plus ".amv".
-            Assert.EndsWith("rule.out.amv""", CommandLine(1))
+            Assert.EndsWith("rule.out.amv""", Ui.CommandLine(1))
         Finally
             amv.Setting_VideoBitRate = quality
         End Try
@@ -58,7 +28,7 @@ Public Class ConvertRuleTests
 
     <Fact>
     Public Sub CropIsScaledFromThePreviewAndMadeEven()
-        Dim line As String = CommandLine(2, crop:=10)
+        Dim line As String = Ui.CommandLine(2, crop:=10)
         ' 10 of 240 at height 350 is 14.58, rounded to 15 and made even; 10 of 320 at width 640 is 20.
         Assert.Contains(" -croptop 16 -cropbottom 16 -cropleft 20 -cropright 20", line)
         Assert.Contains(" -vcodec libxvid -s 640x480  -r 25  -b 800k ", line)
@@ -68,19 +38,19 @@ Public Class ConvertRuleTests
 
     <Fact>
     Public Sub EachOutputKindGetsItsOptions()
-        Assert.Contains(" -vcodec libx264 -s 640x480 ", CommandLine(3))
-        Assert.Contains(" -target vcd ", CommandLine(5))
-        Assert.Contains(" -target dvd ", CommandLine(6))
-        Assert.Contains(" -target pal-dv ", CommandLine(7))
-        Assert.Contains(" -target ntsc-dv ", CommandLine(8))
-        Assert.Contains(" -vn ", CommandLine(9))
-        Assert.Contains(" -f swf ", CommandLine(18))
-        Assert.Contains(" -f mpeg ", CommandLine(20))
+        Assert.Contains(" -vcodec libx264 -s 640x480 ", Ui.CommandLine(3))
+        Assert.Contains(" -target vcd ", Ui.CommandLine(5))
+        Assert.Contains(" -target dvd ", Ui.CommandLine(6))
+        Assert.Contains(" -target pal-dv ", Ui.CommandLine(7))
+        Assert.Contains(" -target ntsc-dv ", Ui.CommandLine(8))
+        Assert.Contains(" -vn ", Ui.CommandLine(9))
+        Assert.Contains(" -f swf ", Ui.CommandLine(18))
+        Assert.Contains(" -f mpeg ", Ui.CommandLine(20))
     End Sub
 
     <Fact>
     Public Sub AudioOnlyInputKeepsTheEncoderName()
-        Dim line As String = CommandLine(9, isAudio:=True)
+        Dim line As String = Ui.CommandLine(9, isAudio:=True)
         Assert.Contains(" -acodec mp3 -ab 128000  -ar 44100 -ac 2", line)
         Assert.DoesNotContain("-vol", line)
     End Sub

@@ -108,4 +108,35 @@ Public Module Ui
         main.txtOutPath.Text = output
         Return output
     End Function
+    ''' <summary>
+    ''' Builds the command line of one job as _StartConvert1 prepares it. The input does not exist,
+    ''' so the encoder ends at once.
+    ''' </summary>
+    Public Function CommandLine(ByVal profile As Integer, Optional ByVal isAudio As Boolean = False, Optional ByVal length As Integer = 100,
+                                 Optional ByVal crop As Short = 0, Optional ByVal height As Integer = 350) As String
+        ' The job takes the next free ID, as AddFiles would give it.
+        Dim job As Integer = FuncConvert.ConvertID
+        If FuncConvert.myConvertParm.Length <= job Then ReDim Preserve FuncConvert.myConvertParm(job)
+        FuncConvert.myConvertParm(job) = New ConvertParm
+        VideoConvertModule.Convert_myConvertParmID = job
+        VideoConvertModule.Convert_StatusPic = New PictureBox
+        VideoConvertModule.Convert_ProgressBar = New MG.Controls.BarLib.iBar
+        VideoConvertModule.Convert_OutputInfomation = New Label
+        VideoConvertModule.Convert_Parm_ID = profile
+        VideoConvertModule.Convert_InputFile = Path.Combine(AppFixture.Media, "missing.avi")
+        VideoConvertModule.Convert_OutputFile = Path.Combine(AppFixture.Media, "rule.out")
+        VideoConvertModule.Convert_IsAudio = isAudio
+        VideoConvertModule.Convert_TotalDuration = 100
+        VideoConvertModule.Convert_TrimmedLength = length
+        VideoConvertModule.Convert_TrimmedStartTime = "00:00:10"
+        VideoConvertModule.Convert_CropTop = crop
+        VideoConvertModule.Convert_CropBottom = crop
+        VideoConvertModule.Convert_CropLeft = crop
+        VideoConvertModule.Convert_CropRight = crop
+        VideoConvertModule.Convert_Video_Height = height
+        VideoConvertModule.Convert_Video_Width = 640
+        VideoConvertModule.StartConvert()
+        Return VideoConvertModule.Convert_Parm_Str
+    End Function
+
 End Module
