@@ -49,9 +49,13 @@ Public Module Ui
 
     ''' <summary>Runs the action on the next visible form of type T, such as a modal dialog that the code under test opens.</summary>
     Public Sub Answer(Of T As Form)(ByVal action As Action(Of T))
+        Answer(Of T)(Function(f) True, action)
+    End Sub
+
+    Public Sub Answer(Of T As Form)(ByVal match As Func(Of T, Boolean), ByVal action As Action(Of T))
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
-                                   Dim found As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible)
+                                   Dim found As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible AndAlso match(f))
                                    If found Is Nothing Then Exit Sub
                                    timer.Stop()
                                    action(found)
