@@ -36,9 +36,9 @@ Public Class frmCrop
         End Try
     End Sub
     Private Sub btnCancel_Click() Handles btnCancel.MyClick
-        ' The player is stopped before Dispose so playback does not outlive the form.
+        ' The player is stopped before Close (whose Closing handler disposes the form) so playback does not outlive it.
         myCropVideo.stopVideo()
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub cbbColor_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbbColor.SelectedIndexChanged
@@ -182,10 +182,10 @@ Public Class frmCrop
                 .Video_CropRight = _nnumRight
             End With
             myCropVideo.stopVideo()
-            Me.Dispose()
+            Me.Close()
         Catch ex As Exception
             Func.Log("btnOK error" & ex.ToString, True)
-            Me.Dispose()
+            Me.Close()
         End Try
     End Sub
 

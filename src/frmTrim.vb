@@ -379,9 +379,9 @@ Public Class frmTrim
 
         End With
 
-        ' The player is stopped before Dispose so playback does not outlive the form.
+        ' The player is stopped before Close (whose Closing handler disposes the form) so playback does not outlive it.
         VideoPlayer_Trim.Stop_Video(True)
-        Me.Dispose()
+        Me.Close()
 
 
     End Sub
@@ -453,7 +453,7 @@ Public Class frmTrim
 
     Private Sub btnCancel_MyClick() Handles btnCancel.MyClick
         VideoPlayer_Trim.Stop_Video(True)
-        Me.Dispose()
+        Me.Close()
     End Sub
 
 End Class

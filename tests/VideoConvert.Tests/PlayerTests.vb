@@ -79,6 +79,8 @@ Public Class PlayerTests
                                   Ui.Click(f.btnOK)
                               End Sub)
         main.Trim()
+        ' The main window takes input again once the dialog is gone.
+        Assert.True(main.Enabled)
         Assert.Equal({Lang.trimError3.Trim, Lang.trimError4.Trim, Lang.trimError5.Trim, "00:00:00-00:00:06"}, messages.ToArray)
         Assert.Equal(2, row.Video_TrimmedLength)
         Assert.Equal("00:00:01", main.ListView_Convert.Items(0).SubItems(Position_Convert_StartTime).Text)
@@ -112,6 +114,7 @@ Public Class PlayerTests
                                   Ui.Click(f.btnOK)
                               End Sub)
         main.Crop()
+        Assert.True(main.Enabled)
         Assert.Equal(20, typed)
         Assert.Equal(12, dragged)
         Assert.Equal(Lang.cropErrorInfo.Trim, message())
