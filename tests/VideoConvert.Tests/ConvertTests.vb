@@ -52,6 +52,13 @@ Public Class ConvertTests
             .Items(1).SubItems(Position_Convert_Checked).Checked = True
             Assert.False(.Items(1).SubItems(Position_Convert_Checked).Checked)
             Assert.Contains("only support preview", message())
+            ' A click on the check box column's header unchecks every row, the next checks them.
+            Dim header = GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic)
+            header.Invoke(main.ListView_Convert, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+            Assert.Equal({1, 0, 0}, {.Columns(0).ImageIndex, If(.Items(0).SubItems(0).Checked, 1, 0), If(.Items(1).SubItems(0).Checked, 1, 0)})
+            message = Ui.AnswerMessage()
+            header.Invoke(main.ListView_Convert, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+            Assert.Equal({0, 1, 0}, {.Columns(0).ImageIndex, If(.Items(0).SubItems(0).Checked, 1, 0), If(.Items(1).SubItems(0).Checked, 1, 0)})
         End With
         Assert.Equal(Lang.InfoMessage_frmMain_TaskCount & "2", main.lblJobs.Text)
     End Sub
