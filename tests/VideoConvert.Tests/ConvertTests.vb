@@ -11,18 +11,6 @@ Public Class ConvertTests
         GetType(Control).GetMethod("OnDragDrop", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main.ListView_Convert, {e})
     End Sub
 
-    Private Sub ChooseProfile(ByVal index As Integer)
-        main.MyProfileShow1.Index = index
-        main.cbbFormat_SelectedIndexChanged()
-    End Sub
-
-    ''' <summary>Clicks Convert, answers the trial note and waits for the batch to end.</summary>
-    Private Sub ConvertAll()
-        Ui.Answer(Of frmConvertNote)(Sub(f) Ui.Click(f.btnLater))
-        Ui.Click(main.btnConvert)
-        Ui.PumpUntil(Function() Not main.isConverting, 120)
-    End Sub
-
     Private Function Row(ByVal i As Integer) As ConvertParm
         Return FuncConvert.myConvertParm(CInt(main.ListView_Convert.Items(i).Tag))
     End Function
@@ -88,10 +76,9 @@ Public Class ConvertTests
     <Fact>
     Public Sub ConvertWritesEachCheckedRow()
         Dim output As String = Ui.NewBatch()
-        Func.Config_ConvertOpenFolder = False
         Drop(Ui.MakeClip("conv1.avi", 6, "320x240", "-c:v mpeg4"), Ui.MakeClip("conv2.avi", 4, "352x288", "-c:v mpeg4"), Ui.MakeClip("conv3.mov", 4, "320x240", "-c:v mpeg4 -c:a aac"))
-        ChooseProfile(0)
-        ConvertAll()
+        Ui.ChooseProfile(0)
+        Ui.ConvertAll()
         ' The MOV row goes through profile 4 (WMV) first; that file is removed afterwards.
         Assert.False(File.Exists(Path.Combine(output, "conv3.amv.wmv")))
         For Each name As String In {"conv1.amv", "conv2.amv", "conv3.amv"}
@@ -103,8 +90,8 @@ Public Class ConvertTests
         Assert.False(main.ListView_Convert.Items(0).SubItems(Position_Convert_Checked).Checked)
         ' A general profile: H.264 MP4 at 640x480.
         main.ListView_Convert.Items(0).SubItems(Position_Convert_Checked).Checked = True
-        ChooseProfile(3)
-        ConvertAll()
+        Ui.ChooseProfile(3)
+        Ui.ConvertAll()
         Dim mp4 As String = Path.Combine(output, "conv1.mp4")
         Assert.Equal("h264" & vbLf & "640" & vbLf & "480", Ui.Probe("stream=codec_name,width,height -select_streams v", mp4).Replace(vbCrLf, vbLf))
         Assert.Equal(2.0, CDbl(Ui.Probe("format=duration", mp4)), 0)
@@ -117,7 +104,7 @@ Public Class ConvertTests
         Dim output As String = Ui.NewBatch()
         Func.Config_ConvertOpenFolder = False
         Drop(Ui.MakeClip("long.avi", 200, "320x240", "-c:v mpeg4"))
-        ChooseProfile(17)
+        Ui.ChooseProfile(17)
         Ui.Answer(Of frmConvertNote)(Sub(f) Ui.Click(f.btnLater))
         Ui.Click(main.btnConvert)
         Ui.PumpUntil(Function() VideoConvertModule.Convert_PID <> -1, 30)

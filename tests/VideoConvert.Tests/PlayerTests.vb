@@ -13,13 +13,6 @@ Public Class PlayerTests
         Return FuncConvert.myConvertParm(CInt(main.ListView_Convert.Items(0).Tag))
     End Function
 
-    Private Sub ConvertAll()
-        Func.Config_ConvertOpenFolder = False
-        Ui.Answer(Of frmConvertNote)(Sub(f) Ui.Click(f.btnLater))
-        Ui.Click(main.btnConvert)
-        Ui.PumpUntil(Function() Not main.isConverting, 120)
-    End Sub
-
     Private Sub Mouse(ByVal c As Control, ByVal name As String, ByVal x As Integer, ByVal y As Integer)
         GetType(Control).GetMethod("On" & name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
     End Sub
@@ -85,9 +78,8 @@ Public Class PlayerTests
         Assert.Equal(2, row.Video_TrimmedLength)
         Assert.Equal("00:00:01", main.ListView_Convert.Items(0).SubItems(Position_Convert_StartTime).Text)
         Assert.Equal("00:00:02", main.ListView_Convert.Items(0).SubItems(Position_Convert_TrimmedLength).Text)
-        main.MyProfileShow1.Index = 4
-        main.cbbFormat_SelectedIndexChanged()
-        ConvertAll()
+        Ui.ChooseProfile(4)
+        Ui.ConvertAll()
         Assert.Contains(" -ss 00:00:01 -t 2 ", VideoConvertModule.Convert_Parm_Str)
         Assert.Equal(2.0, CDbl(Ui.Probe("format=duration", Path.Combine(main.txtOutPath.Text, "trim.wmv"))), 0)
     End Sub
@@ -120,9 +112,8 @@ Public Class PlayerTests
         Assert.Equal(Lang.cropErrorInfo.Trim, message())
         Assert.Equal({20, 20, 20, 20}, {row.Video_CropTop, row.Video_CropButton, row.Video_CropLeft, row.Video_CropRight})
         ' The WMV profile keeps the source size, so the output shows the crop: 320-40 by 240-40.
-        main.MyProfileShow1.Index = 4
-        main.cbbFormat_SelectedIndexChanged()
-        ConvertAll()
+        Ui.ChooseProfile(4)
+        Ui.ConvertAll()
         Assert.Equal("280" & vbLf & "200", Ui.Probe("stream=width,height -select_streams v", Path.Combine(main.txtOutPath.Text, "crop.wmv")).Replace(vbCrLf, vbLf))
     End Sub
 

@@ -60,13 +60,10 @@ Public Class ServerTests
     <Fact>
     Public Sub ReportReachesTheServerWithTheCounts()
         Dim output As String = Ui.NewBatch()
-        Func.Config_ConvertOpenFolder = False
         Dim before As Integer = Func.myReport.ReportConvert_OKCount
         main.MyProfileShow1.Index = 0
         main.AddFiles(Ui.MakeClip("report.avi", 2, "320x240", "-c:v mpeg4"))
-        Ui.Answer(Of frmConvertNote)(Sub(f) Ui.Click(f.btnLater))
-        Ui.Click(main.btnConvert)
-        Ui.PumpUntil(Function() Not main.isConverting, 60)
+        Ui.ConvertAll(60)
         Dim listener As New TcpListener(IPAddress.Loopback, 0)
         listener.Start()
         Dim request As String = ""

@@ -104,6 +104,20 @@ Public Module Ui
         Return Run("ffprobe", "-v error -show_entries " & entry & " -of default=noprint_wrappers=1:nokey=1 """ & file & """").Trim
     End Function
 
+    ''' <summary>Chooses a profile as the profile chooser does: every row takes its extension.</summary>
+    Public Sub ChooseProfile(ByVal index As Integer)
+        AppFixture.Main.MyProfileShow1.Index = index
+        AppFixture.Main.cbbFormat_SelectedIndexChanged()
+    End Sub
+
+    ''' <summary>Clicks Convert, answers the trial note and waits for the batch to end; the output folder is not opened.</summary>
+    Public Sub ConvertAll(Optional ByVal seconds As Integer = 120)
+        Func.Config_ConvertOpenFolder = False
+        Answer(Of frmConvertNote)(Sub(f) Click(f.btnLater))
+        Click(AppFixture.Main.btnConvert)
+        PumpUntil(Function() Not AppFixture.Main.isConverting, seconds)
+    End Sub
+
     ''' <summary>Empties the queue and sets the output folder, as a user does before a new batch.</summary>
     Public Function NewBatch() As String
         Dim main As frmMain = AppFixture.Main
