@@ -98,11 +98,10 @@ Public Class CropVideo
             lblDragTop.Top = Panel_Top.Height + Panel_Top.Top
 
             ' Positions above the zero point are shown but not reported, so _top keeps the last
-            ' non-negative value. cropTop is raised before _top changes, so a handler reading
-            ' Crop_Top sees the previous value.
+            ' non-negative value.
             If Not lblDragTop.Top - originalTop < 0 Then
-                RaiseEvent cropTop(sender, e)
                 _top = lblDragTop.Top - originalTop
+                RaiseEvent cropTop(sender, e)
                 lblTop.Text = _top
             End If
 
@@ -122,8 +121,8 @@ Public Class CropVideo
 
             If Not lblDragTop.Top - originalTop < 0 Then
 
-                RaiseEvent cropTop(sender, e)
                 _top = lblDragTop.Top - originalTop
+                RaiseEvent cropTop(sender, e)
                 lblTop.Text = _top
             End If
 
@@ -145,8 +144,8 @@ Public Class CropVideo
             ' marker at 221, the crop is 20.
             If Not 0 - (lblDragBottom.Top - originalBottom) < 0 Then
 
-                RaiseEvent cropBottom(sender, e)
                 _bottom = 0 - (lblDragBottom.Top - originalBottom)
+                RaiseEvent cropBottom(sender, e)
                 lblBottom.Text = _bottom
             End If
 
@@ -170,8 +169,8 @@ Public Class CropVideo
         End If
 
         If Not 0 - (lblDragBottom.Top - originalBottom) < 0 Then
-            RaiseEvent cropBottom(sender, e)
             _bottom = 0 - (lblDragBottom.Top - originalBottom)
+            RaiseEvent cropBottom(sender, e)
             lblBottom.Text = _bottom
         End If
 
@@ -192,8 +191,8 @@ Public Class CropVideo
             ' As with the top edge, positions left of the zero point leave _left at its last
             ' non-negative value.
             If Not lblDragLeft.Left - originalLeft < 0 Then
-                RaiseEvent cropLeft(sender, e)
                 _left = lblDragLeft.Left - originalLeft
+                RaiseEvent cropLeft(sender, e)
                 lblLeft.Text = _left
             End If
 
@@ -213,8 +212,8 @@ Public Class CropVideo
             Panel_Left.Left = originalLeft - Panel_Left.Width
 
             If Not lblDragLeft.Left - originalLeft < 0 Then
-                RaiseEvent cropLeft(sender, e)
                 _left = lblDragLeft.Left - originalLeft
+                RaiseEvent cropLeft(sender, e)
                 lblLeft.Text = _left
             End If
 
@@ -233,8 +232,8 @@ Public Class CropVideo
             ' The right crop counts leftward from the zero point. With originalRight 318 and the
             ' marker at 300, the crop is 18.
             If Not 0 - (lblDragRight.Left - originalRight) < 0 Then
-                RaiseEvent cropRight(sender, e)
                 _right = 0 - (lblDragRight.Left - originalRight)
+                RaiseEvent cropRight(sender, e)
                 lblRight.Text = _right
             End If
 
@@ -252,8 +251,8 @@ Public Class CropVideo
             lblDragRight.Left = originalRight
             Panel_Right.Left = originalRight
             If Not 0 - (lblDragRight.Left - originalRight) < 0 Then
-                RaiseEvent cropRight(sender, e)
                 _right = 0 - (lblDragRight.Left - originalRight)
+                RaiseEvent cropRight(sender, e)
                 lblRight.Text = _right
             End If
 

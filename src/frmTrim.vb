@@ -187,12 +187,11 @@ Public Class frmTrim
     End Sub
 
     ''' <summary>
-    ''' Restores the start to zero and the end to the time loaded with the record; the end slider
-    ''' goes to Video_Length.
+    ''' Restores the start to zero and the end, in the box as on the slider, to Video_Length.
     ''' </summary>
     Private Sub btnReset_Click() Handles btnReset.MyClick
         txtStartTime.Text = "00:00:00"
-        txtEndTime.Text = Trim_EndTime
+        txtEndTime.Text = GetLength(Video_Length)
         TrackBar_start.Value = 0
         TrackBar_end.Value = TrackBar_end.Maximum
     End Sub
@@ -319,8 +318,8 @@ Public Class frmTrim
 
         Dim wrStartTimeParm() = StartTime.Split(":")
         Dim wrEndTimeParm() = EndTime.Split(":")
-        ' The end time loaded from the record is the upper bound for both new times.
-        Dim wrTrimLength() = Trim_EndTime.Split(":")
+        ' The video's length is the upper bound for both new times.
+        Dim wrTrimLength() = GetLength(Video_Length).Split(":")
 
         wrStartTime_Hour = wrStartTimeParm(0)
         wrStartTime_Minute = wrStartTimeParm(1)

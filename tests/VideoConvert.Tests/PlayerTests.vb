@@ -65,8 +65,6 @@ Public Class PlayerTests
                                       Ui.Click(f.btnOK)
                                       messages.Add(message())
                                   Next
-                                  Ui.Click(f.btnReset)
-                                  messages.Add(f.txtStartTime.Text & "-" & f.txtEndTime.Text)
                                   f.txtStartTime.Text = "00:00:01"
                                   f.txtEndTime.Text = "00:00:03"
                                   Ui.Click(f.btnOK)
@@ -74,7 +72,7 @@ Public Class PlayerTests
         main.Trim()
         ' The main window takes input again once the dialog is gone.
         Assert.True(main.Enabled)
-        Assert.Equal({Lang.trimError3.Trim, Lang.trimError4.Trim, Lang.trimError5.Trim, "00:00:00-00:00:06"}, messages.ToArray)
+        Assert.Equal({Lang.trimError3.Trim, Lang.trimError4.Trim, Lang.trimError5.Trim}, messages.ToArray)
         Assert.Equal(2, row.Video_TrimmedLength)
         Assert.Equal("00:00:01", main.ListView_Convert.Items(0).SubItems(Position_Convert_StartTime).Text)
         Assert.Equal("00:00:02", main.ListView_Convert.Items(0).SubItems(Position_Convert_TrimmedLength).Text)
@@ -85,17 +83,31 @@ Public Class PlayerTests
     End Sub
 
     <Fact>
+    Public Sub TrimmedRowIsBoundByTheVideoLength()
+        Dim row As ConvertParm = QueueOne("retrim.avi", 6)
+        row.Video_TrimmedStartedTime = "00:00:01"
+        row.Video_TrimmedEndTime = "00:00:03"
+        Dim seen As New List(Of String)
+        Ui.Answer(Of frmTrim)(Sub(f)
+                                  Ui.Click(f.btnReset)
+                                  seen.Add(f.txtEndTime.Text & " " & f.TrackBar_end.Value)
+                                  f.txtStartTime.Text = "00:00:01"
+                                  f.txtEndTime.Text = "00:00:05"
+                                  Ui.Click(f.btnOK)
+                              End Sub)
+        main.Trim()
+        Assert.Equal("00:00:06 6", seen(0))
+        Assert.Equal(4, row.Video_TrimmedLength)
+        Assert.Equal("00:00:04", main.ListView_Convert.Items(0).SubItems(Position_Convert_TrimmedLength).Text)
+    End Sub
+
+    <Fact>
     Public Sub CropStoresMarginsAndTheConversionCrops()
         Dim row As ConvertParm = QueueOne("crop.avi", 3)
-        Dim typed As Short = -1, dragged As Short = -1, message As Func(Of String) = Nothing
+        Dim typed As Short = -1, message As Func(Of String) = Nothing
         Ui.Answer(Of frmCrop)(Sub(f)
                                   f.NumericUpDown_top.Value = 20
                                   typed = f.myCropVideo.Crop_Top
-                                  ' Dragging the left marker 12 pixels in sets its box.
-                                  Mouse(f.myCropVideo.lblDragLeft, "MouseDown", 0, 0)
-                                  Mouse(f.myCropVideo.lblDragLeft, "MouseMove", 12, 0)
-                                  Mouse(f.myCropVideo.lblDragLeft, "MouseUp", 0, 0)
-                                  dragged = f.myCropVideo.Crop_Left
                                   f.NumericUpDown_bottom.Value = 300
                                   message = Ui.AnswerMessage()
                                   Ui.Click(f.btnOK)
@@ -108,13 +120,30 @@ Public Class PlayerTests
         main.Crop()
         Assert.True(main.Enabled)
         Assert.Equal(20, typed)
-        Assert.Equal(12, dragged)
         Assert.Equal(Lang.cropErrorInfo.Trim, message())
         Assert.Equal({20, 20, 20, 20}, {row.Video_CropTop, row.Video_CropButton, row.Video_CropLeft, row.Video_CropRight})
         ' The WMV profile keeps the source size, so the output shows the crop: 320-40 by 240-40.
         Ui.ChooseProfile(4)
         Ui.ConvertAll()
         Assert.Equal("280" & vbLf & "200", Ui.Probe("stream=width,height -select_streams v", Path.Combine(main.txtOutPath.Text, "crop.wmv")).Replace(vbCrLf, vbLf))
+    End Sub
+
+    <Fact>
+    Public Sub DraggedCropLineSetsItsBoxAndTheRow()
+        Dim row As ConvertParm = QueueOne("drag.avi", 2)
+        Dim seen As New List(Of Integer)
+        Ui.Answer(Of frmCrop)(Sub(f)
+                                  Dim line As Label = f.myCropVideo.lblDragLeft, zero As Integer = line.Left
+                                  Mouse(line, "MouseDown", 0, 0)
+                                  Mouse(line, "MouseMove", 7, 0)
+                                  Mouse(line, "MouseMove", 5, 0)
+                                  Mouse(line, "MouseUp", 0, 0)
+                                  seen.AddRange({line.Left - zero, f.myCropVideo.Crop_Left, CInt(f.NumericUpDown_left.Value)})
+                                  Ui.Click(f.btnOK)
+                              End Sub)
+        main.Crop()
+        Assert.Equal({12, 12, 12}, seen.ToArray)
+        Assert.Equal(12, row.Video_CropLeft)
     End Sub
 
     <Fact>
