@@ -379,6 +379,7 @@ Module Lang
             .AboutToolStripMenuItem.Text = menuAbout
 
             .lblConvert_Output.Text = msgReady
+            .RefreshJobs()
 
             .btnDelete.Title = btnDelete
             .btnClear.Title = btnClear

@@ -691,6 +691,7 @@ Public Class frmMain
             myMsgBox(Lang.ErrorMessage_frmMain_CreateDirectory, frmConfirmationOKonly._Stly.ErrorImage, 0, 0, False)
 
             isConverting = False
+            lblStartStop.Text = Lang.btnStart
             btnConvert.Enabled = True
             StartToolStripMenuItem.Enabled = True
             Exit Sub
@@ -865,7 +866,7 @@ Public Class frmMain
             Dim pb As PictureBox = ListView_Convert.Items(i).SubItems(Position_Convert_Status).Control
             pb.Image = My.Resources.convert_Error
             ListView_Convert.Items(i).SubItems(Position_Convert_Checked).Checked = False
-            myConvertParm(i).Video_ConvertStatus = "error"
+            myConvertParm(Convert.ToInt16(ListView_Convert.Items(i).Tag)).Video_ConvertStatus = "error"
             Log("Start convert error! " & ex.Message, True)
         End Try
 

@@ -46,7 +46,16 @@ Namespace GlacialComponents.Controls
     Public Class GLColumn
         Friend Owner As GlacialList
         Private _imageIndex As Integer = -1
+        Private _text As String
         Public Property Text As String
+            Get
+                Return _text
+            End Get
+            Set(ByVal value As String)
+                _text = value
+                If Owner IsNot Nothing Then Owner.Redraw()
+            End Set
+        End Property
         Public Property Width As Integer
         Public Property TextAlignment As HorizontalAlignment
         Public Property CheckBoxes As Boolean

@@ -100,6 +100,22 @@ Public Class ConvertTests
     End Sub
 
     <Fact>
+    Public Sub FailingRowAfterARemovalMarksItsOwnRecord()
+        Ui.NewBatch()
+        Drop(Ui.MakeClip("kept.avi", 2, "320x240", "-c:v mpeg4"), Ui.MakeClip("failing.mp3", 2, ""))
+        Dim removed As ConvertParm = Row(0)
+        main.ListView_Convert.Items(0).Selected = True
+        FuncConvert.SelectedItemIndex = 0
+        Ui.Answer(Of frmConfirmationYesNo)(Sub(f) Ui.Click(f.btnYes))
+        main.Remove()
+        ' DV PAL's "Auto" audio bit rate cannot be read as a number, so the MP3 row fails.
+        Ui.ChooseProfile(7)
+        Ui.ConvertAll()
+        Assert.Equal("error", Row(0).Video_ConvertStatus)
+        Assert.NotEqual("error", removed.Video_ConvertStatus)
+    End Sub
+
+    <Fact>
     Public Sub StopEndsTheRunningEncoder()
         Dim output As String = Ui.NewBatch()
         Func.Config_ConvertOpenFolder = False
