@@ -33,6 +33,8 @@ Public Class UC_ToolButton
         End Get
         Set(ByVal value As String)
             lblTitle.Text = value
+            ' The button is as wide as its picture and title, so a longer translation widens it.
+            Me.Width = pic.Width + TextRenderer.MeasureText(value, lblTitle.Font).Width + 6
         End Set
     End Property
 
