@@ -16,6 +16,7 @@ export STANDIN_LOG="${STANDIN_LOG:-/tmp/standin.log}" port="${STANDIN_PORT:-8650
 mono "$root/stubs/server/bin/Debug/net48/UpdateServer.exe" "$port" "${UPDATE_XML:-$root/stubs/server/update.xml}" "$STANDIN_LOG" &
 server=$!
 trap 'kill $server' EXIT
-export http_proxy="http://127.0.0.1:$port" PATH="$root/stubs/desktop:$PATH" MONO_IOMAP=all
+# The forms are laid out for Tahoma, which fonts.conf adds to the system's fonts.
+export http_proxy="http://127.0.0.1:$port" PATH="$root/stubs/desktop:$PATH" MONO_IOMAP=all FONTCONFIG_FILE="$root/fonts.conf"
 cd "$root/src/bin/Debug/net48"
 mono AMVConverterStudio.exe
