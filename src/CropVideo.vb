@@ -52,11 +52,11 @@ Public Class CropVideo
     Public Sub Init_Player()
         Try
 
-            ' Any exception from loading is discarded, so a failed load raises no error to the
-            ' caller.
+            ' An exception from loading is logged; the caller is not told of a failed load.
             VideoPlayer1.Load_Video(_videoURL)
 
         Catch ex As Exception
+            Log("Load video error " & ex.Message, True)
         End Try
     End Sub
 
@@ -249,7 +249,7 @@ Public Class CropVideo
         If lblDragRight.Left >= originalRight Then
 
             lblDragRight.Left = originalRight
-            Panel_Right.Left = originalRight
+            Panel_Right.Left = originalRight + lblDragRight.Width
             If Not 0 - (lblDragRight.Left - originalRight) < 0 Then
                 _right = 0 - (lblDragRight.Left - originalRight)
                 RaiseEvent cropRight(sender, e)

@@ -67,10 +67,12 @@ Public Class EasyHttp
         ' abrufen der Antwort
         Try
             resp = CType(http.GetResponse(), HttpWebResponse)
-            ' True lets the reader pick the encoding from a byte-order mark.
-            sr = New StreamReader(resp.GetResponseStream, True)
+            ' A charset named in the content type is used; True lets a byte-order mark decide.
+            sr = New StreamReader(resp.GetResponseStream, If(resp.ContentType.ToLower.Contains("charset="), Encoding.GetEncoding(resp.CharacterSet), Encoding.UTF8), True)
             res = sr.ReadToEnd
         Catch ex As WebException
+            ' An error status carries a response too; closing it frees its connection.
+            If ex.Response IsNot Nothing Then ex.Response.Close()
             Return "Exception:" + ex.Message
         Finally
             ' Closing the reader also closes the response stream under it.

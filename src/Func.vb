@@ -179,7 +179,7 @@ Module Func
             End If
 
             '转换默认参数
-            Config_ConvertParmIndex = ini.GetINI("Convert", "DefaultIndex", "", Config_FileName)
+            Config_ConvertParmIndex = ini.GetINI("Convert", "DefaultIndex", Config_ConvertParmIndex, Config_FileName)
             Config_VideoEncoder = ini.GetINI("Convert", "VideoEncoder", "", Config_FileName)
             Config_VideoWidth = ini.GetINI("Convert", "VideoWidth", "", Config_FileName)
             Config_VideoHeight = ini.GetINI("Convert", "VideoHeight", "", Config_FileName)
@@ -318,7 +318,7 @@ Module Func
                 ' returned. For example, "C:\v\a.avi" with "amv" gives "a.amv".
                 file = System.IO.Path.GetFileNameWithoutExtension(file) & "." & newExtName
             Else
-                file = file & newExtName
+                file = file & "." & newExtName
             End If
             Return file
         Catch ex As Exception

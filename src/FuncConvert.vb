@@ -34,6 +34,7 @@ Module FuncConvert
 			' stream is Nothing, Load throws, and the error is only logged.
 			Dim stream As System.IO.Stream = System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream("VideoConvert.Format.xml")
 			formatXML.Load(stream)
+			stream.Close()
 			Node = formatXML.DocumentElement.SelectNodes("FormatInfo")
 			' Both arrays are sized to the node count and filled in document order, so index i
 			' refers to the same profile in each. With zero nodes they become empty arrays.
@@ -175,8 +176,8 @@ Module FuncConvert
 	Public Function isAudio(ByVal fileName) As Boolean
 		Dim i As Short
 		For i = 0 To UBound(extNameAudio)
-			' EndsWith here is case-sensitive, so ".MP3" does not match ".mp3".
-			If Convert_InputFile.EndsWith(extNameAudio(i)) Then
+			' The name is lowered first, so ".MP3" matches ".mp3".
+			If CStr(fileName).ToLower.EndsWith(extNameAudio(i)) Then
 				Return True
 			End If
 		Next

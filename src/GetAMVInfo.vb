@@ -7,8 +7,8 @@ Public Class GetAMVInfo
     ''' Opens the file for DirectX playback and returns its Duration as text.
     ''' </summary>
     Public Shared Function GetDuration(ByVal fileName As String) As String
-        Dim dvplayer As Microsoft.DirectX.AudioVideoPlayback.Video
-        dvplayer = New Microsoft.DirectX.AudioVideoPlayback.Video(fileName)
-        Return dvplayer.Duration
+        Using dvplayer As New Microsoft.DirectX.AudioVideoPlayback.Video(fileName)
+            Return dvplayer.Duration
+        End Using
     End Function
 End Class

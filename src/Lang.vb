@@ -170,6 +170,7 @@ Module Lang
 
 
         doc.Load(stream)
+        stream.Close()
 
         ' Translate MainWin
         mainNode = doc.DocumentElement.SelectSingleNode("ToolBar")
@@ -531,7 +532,7 @@ Module Lang
             .Label6.Text = lblFrameRate
             .Label11.Text = lblAspect
             .Label17.Text = lblEncoder
-            .Label12.Text = lblFrameRate
+            .Label12.Text = lblBitRate
             .Label15.Text = lblChannel
             .Label14.Text = lblSampleRate
             .btnOK.Title = btnOK

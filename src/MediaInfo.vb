@@ -147,9 +147,9 @@ Public Class MediaInfo
                 Dim outPutText As String = outLine.Data.ToString.Trim
                 If outPutText.StartsWith("Input") And outPutText.Contains("#") Then
                     ' Example: "Input #0, flv, from 'a.flv':" becomes "flv". A list such as
-                    ' "mov,mp4,m4a" is kept whole, up to the last comma.
+                    ' "mov,mp4,m4a" is kept whole, up to the ", from '" before the file name.
                     outPutText = outPutText.Substring(outPutText.IndexOf(",") + 1).Trim
-                    outPutText = outPutText.Substring(0, outPutText.LastIndexOf(",")).Trim
+                    outPutText = outPutText.Substring(0, outPutText.IndexOf(", from '")).Trim
                     _media_info.MediaType = outPutText
                 End If
 

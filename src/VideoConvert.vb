@@ -468,19 +468,19 @@ Module VideoConvertModule
                         Else
                             tmp_Channel = 1
                         End If
-                        ' Audio-only jobs always pass -ab, so a bitrate of "Auto" throws in CDbl.
-                        ' The encoder name is not mapped to libmp3lame here.
-                        vbitRate = " -acodec " & .Setting_AudioEncoder.ToLower & " -ab " & _
-                            CDbl(.Setting_AudioBitRate) * 1000 & "  -ar " & .Setting_AudioSampleRate & " -ac " & tmp_Channel
+                        ' A bitrate of "Auto" passes no -ab, as for video input. The encoder name
+                        ' is not mapped to libmp3lame here.
+                        vbitRate = " -acodec " & .Setting_AudioEncoder.ToLower & If(.Setting_AudioBitRate = "Auto", "", " -ab " & _
+                            CDbl(.Setting_AudioBitRate) * 1000) & "  -ar " & .Setting_AudioSampleRate & " -ac " & tmp_Channel
                         Convert_Parm_Str = " -i " & Chr(34) & Convert_InputFile & Chr(34) & vbitRate & CameraHistoryParm & " -y " & Chr(34) & Convert_OutputFile & Chr(34)
                     End With
                 End If
         End Select
 
+        Dim sourceConverter As System.Diagnostics.Process = New System.Diagnostics.Process
         Try
             Func.Log("Input file:" & Convert_InputFile, True)
             Func.Log("Output file:" & Convert_OutputFile, True)
-            Dim sourceConverter As System.Diagnostics.Process = New System.Diagnostics.Process
             With sourceConverter
                 If FuncConvert.mySetting(Convert_Parm_ID).Setting_ExtName.ToLower = "amv" Or FuncConvert.mySetting(Convert_Parm_ID).Setting_ExtName.ToLower = "mtv" Then
                     ' AMV and MTV jobs use a separate bundled encoder executable. Both executables
@@ -546,6 +546,8 @@ Module VideoConvertModule
             ' Convert_Stop is set only when the encoder could not be started or waited on. Errors
             ' in the rename or header steps do not set it.
             Convert_Stop = True
+            sourceConverter.Dispose()
+            Convert_PID = -1
             Func.Log(ex.Message, True)
             Func.myMsgBox(ex.Message, frmConfirmationOKonly._Stly.ErrorImage, 0, 0, True)
         End Try

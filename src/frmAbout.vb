@@ -7,15 +7,19 @@ Imports System.Windows.Forms
 Public Class frmAbout
 
     Dim mouse_offset As Drawing.Point
+    Dim press_location As Drawing.Point
 
     Public Sub New()
         ' This call is required by the designer.
         InitializeComponent()
+        ' The form sees Escape first, even while the link label holds the focus.
+        Me.KeyPreview = True
         AddHandler MyBase.MouseDown, AddressOf frmMain_MouseDown
     End Sub
 
     Private Sub frmAbout_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click
-        Me.Close()
+        ' A release that ends a drag only moves the window.
+        If Me.Location = press_location Then Me.Close()
     End Sub
 
     Private Sub frmAbout_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -43,6 +47,7 @@ Public Class frmAbout
         End If
     End Sub
     Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        mouse_offset = New Point(-e.X, -e.Y)
+        mouse_offset = New Point(e.X, e.Y)
+        press_location = Me.Location
     End Sub
 End Class

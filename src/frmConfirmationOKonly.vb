@@ -119,7 +119,7 @@ Public Class frmConfirmationOKonly
         End If
     End Sub
     Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        mouse_offset = New Point(-e.X, -e.Y)
+        mouse_offset = New Point(e.X, e.Y)
     End Sub
 
 End Class

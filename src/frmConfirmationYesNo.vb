@@ -115,7 +115,7 @@ Public Class frmConfirmationYesNo
         End If
     End Sub
     Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        mouse_offset = New Point(-e.X, -e.Y)
+        mouse_offset = New Point(e.X, e.Y)
     End Sub
 
     Private Sub btnNO_Click() Handles btnNo.MyClick

@@ -189,7 +189,7 @@ Public Class frmConvertSetting
         End If
     End Sub
     Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        mouse_offset = New Point(-e.X, -e.Y)
+        mouse_offset = New Point(e.X, e.Y)
     End Sub
 
     Private Sub LoadParm()
@@ -233,6 +233,8 @@ Public Class frmConvertSetting
             Num_V_Width.Enabled = True
             Exit Sub
         ElseIf cbb_V_Resolution.Text = "Auto" Then
+            Num_V_Height.Enabled = False
+            Num_V_Width.Enabled = False
             Num_V_Width.Value = 0
             Num_V_Height.Value = 0
             Exit Sub

@@ -220,7 +220,7 @@ Public Class frmCrop
         End If
     End Sub
     Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        mouse_offset = New Point(-e.X, -e.Y)
+        mouse_offset = New Point(e.X, e.Y)
     End Sub
 #End Region
     Private Sub btnPlay_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnPlay.MouseDown
@@ -301,7 +301,7 @@ Public Class frmCrop
                 End Select
             End With
         Catch ex As Exception
-
+            Log("Play video error " & ex.Message, True)
         End Try
     End Sub
 
@@ -317,7 +317,7 @@ Public Class frmCrop
                 btnPlay.Image = My.Resources.btn_play_Normal
             End With
         Catch ex As Exception
-
+            Log("Stop video error " & ex.Message, True)
         End Try
     End Sub
 

@@ -155,7 +155,7 @@ Public Class frmFullVideo
             End With
 
         Catch ex As Exception
-
+            Log("Play video error " & ex.Message, True)
         End Try
 
     End Sub

@@ -324,9 +324,9 @@ Public Class frmMain
                     If .Items(SelectedItemIndex).Selected Then
                         str = myConvertParm(.Items(SelectedItemIndex).Tag).Video_FullNameInput
                         .Items.Remove(SelectedItemIndex)
+                        TaskCount -= 1
                     End If
 
-                    TaskCount -= 1
                     If TaskCount = 0 Then
                         picAD.Visible = True
                         lblTitle.Text = ""
@@ -706,8 +706,8 @@ Public Class frmMain
         ' Conversion runs off the UI thread so the form keeps responding. _StartConvert clears
         ' isConverting when it finishes.
         Dim thread As New Thread(AddressOf _StartConvert)
-        thread.Start()
         isConverting = True
+        thread.Start()
 
 
     End Sub
@@ -721,7 +721,7 @@ Public Class frmMain
             For i = 0 To .Items.Count - 1
                 ' Convert_Stop is checked only between rows. The row in progress ends when
                 ' _stopConvert kills its process.
-                If Convert_Stop Then Exit For
+                If Convert_Stop Or i >= .Items.Count Then Exit For
                 _StartConvert1(i)
             Next
         End With
@@ -862,11 +862,13 @@ Public Class frmMain
 
         Catch ex As Exception
             ' A failed row gets the error icon and is unchecked, so the batch moves on to the next
-            ' row.
-            Dim pb As PictureBox = ListView_Convert.Items(i).SubItems(Position_Convert_Status).Control
-            pb.Image = My.Resources.convert_Error
-            ListView_Convert.Items(i).SubItems(Position_Convert_Checked).Checked = False
-            myConvertParm(Convert.ToInt16(ListView_Convert.Items(i).Tag)).Video_ConvertStatus = "error"
+            ' row. A row removed while it was converted has nothing left to mark.
+            If i < ListView_Convert.Items.Count Then
+                Dim pb As PictureBox = ListView_Convert.Items(i).SubItems(Position_Convert_Status).Control
+                pb.Image = My.Resources.convert_Error
+                ListView_Convert.Items(i).SubItems(Position_Convert_Checked).Checked = False
+                myConvertParm(Convert.ToInt16(ListView_Convert.Items(i).Tag)).Video_ConvertStatus = "error"
+            End If
             Log("Start convert error! " & ex.Message, True)
         End Try
 
@@ -971,7 +973,7 @@ Public Class frmMain
         End If
     End Sub
     Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        mouse_offset = New Point(-e.X, -e.Y)
+        mouse_offset = New Point(e.X, e.Y)
         ismove = True
     End Sub
 

@@ -57,6 +57,7 @@ ReOpen:
             Me.Close()
         Catch ex As Exception
             Func.Log("Save configuration error:" & ex.ToString, True)
+            Func.myMsgBox(ErrorMessage_frmOption_Save, frmConfirmationOKonly._Stly.ErrorImage, 0, 0, False)
             Me.Close()
         End Try
     End Sub

@@ -23,7 +23,7 @@ Public Class frmProperties
     End Sub
 
     ''' <summary>
-    ''' Holds the negated client point of the last left or right press.
+    ''' Holds the client point of the last left or right press.
     ''' </summary>
     Dim mouse_offset As New Point
 
@@ -35,7 +35,7 @@ Public Class frmProperties
 
         If e.Button = Windows.Forms.MouseButtons.Left Or e.Button = Windows.Forms.MouseButtons.Right Then
 
-            mouse_offset = New Point(-e.X, -e.Y)
+            mouse_offset = New Point(e.X, e.Y)
 
         End If
 

@@ -106,7 +106,7 @@ Public Class frmReg
         End If
     End Sub
     Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        mouse_offset = New Point(-e.X, -e.Y)
+        mouse_offset = New Point(e.X, e.Y)
     End Sub
 
     Private Sub btnOK_Click() Handles btnOK.MyClick

@@ -10,8 +10,7 @@ Public Class frmRename
     Public Property FileName() As String
         Get
             ' Filtering happens on read, so the result holds only the extension when OK was never
-            ' clicked or the name was all illegal characters. Example: "a<b>" with ".mp4" gives
-            ' "ab.mp4".
+            ' clicked. Example: "a<b>" with ".mp4" gives "ab.mp4".
             Return 过滤非法字符(_FileName) & _extName
         End Get
         Set(ByVal value As String)
@@ -41,8 +40,8 @@ Public Class frmRename
     End Sub
 
     Private Sub btnOK_Click() Handles btnOK.MyClick
-        ' An empty box keeps the dialog open.
-        If txtFileName.Text = "" Then Exit Sub
+        ' A box that is empty once illegal characters and spaces are dropped keeps the dialog open.
+        If 过滤非法字符(txtFileName.Text) = "" Then Exit Sub
         _FileName = txtFileName.Text
         _status = True
         Me.Close()

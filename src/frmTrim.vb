@@ -35,9 +35,9 @@ Public Class frmTrim
 
     Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
 
-        ' Stores the negated click point so MouseMove can subtract it and keep that point under
+        ' Stores the click point so MouseMove can subtract it and keep that point under
         ' the cursor.
-        mouse_offset = New Point(-e.X, -e.Y)  'set the location of our mouse click
+        mouse_offset = New Point(e.X, e.Y)  'set the location of our mouse click
 
     End Sub
 #End Region
@@ -295,7 +295,7 @@ Public Class frmTrim
 
     Private Sub btnOK_Click() Handles btnOK.MyClick
         ' Both boxes must hold a full eight-character "hh:mm:ss"; otherwise the click does
-        ' nothing.
+        ' nothing. Eight characters that are not such a time are refused with a message.
         If txtStartTime.Text.Length() <> 8 Or txtEndTime.Text.Length <> 8 Then
             Exit Sub
         End If
@@ -321,13 +321,23 @@ Public Class frmTrim
         ' The video's length is the upper bound for both new times.
         Dim wrTrimLength() = GetLength(Video_Length).Split(":")
 
-        wrStartTime_Hour = wrStartTimeParm(0)
-        wrStartTime_Minute = wrStartTimeParm(1)
-        wrStartTime_Second = wrStartTimeParm(2)
+        Try
+            wrStartTime_Hour = wrStartTimeParm(0)
+            wrStartTime_Minute = wrStartTimeParm(1)
+            wrStartTime_Second = wrStartTimeParm(2)
+        Catch ex As Exception
+            Func.myMsgBox(Lang.trimError1, frmConfirmationOKonly._Stly.ErrorImage, 0, 0, False)
+            Exit Sub
+        End Try
 
-        wrEndTime_Hour = wrEndTimeParm(0)
-        wrEndTime_Minute = wrEndTimeParm(1)
-        wrEndTime_Second = wrEndTimeParm(2)
+        Try
+            wrEndTime_Hour = wrEndTimeParm(0)
+            wrEndTime_Minute = wrEndTimeParm(1)
+            wrEndTime_Second = wrEndTimeParm(2)
+        Catch ex As Exception
+            Func.myMsgBox(Lang.trimError2, frmConfirmationOKonly._Stly.ErrorImage, 0, 0, False)
+            Exit Sub
+        End Try
 
         wrTrimLength_Hour = wrTrimLength(0)
         wrTrimLength_Minute = wrTrimLength(1)
@@ -429,6 +439,7 @@ Public Class frmTrim
             End With
 
         Catch ex As Exception
+            Log("Play video error " & ex.Message, True)
         End Try
     End Sub
 

@@ -16,6 +16,9 @@ Public Class myProfileRight
         Dim item As ItemDetail
         With Me.Panel_Right_Main
             .SuspendLayout()
+            For Each old As Control In .Controls.Cast(Of Control).ToArray
+                old.Dispose()
+            Next
             .Controls.Clear()
             .Refresh()
             ' Reverse order for the same DockStyle.Top stacking, so mySetting(0) sits at the top.
@@ -80,6 +83,7 @@ Public Class myProfileRight
             ' index and format.
             frmMain.cbbFormat_SelectedIndexChanged()
         Catch ex As Exception
+            Log(ex.ToString, True)
 
         End Try
 

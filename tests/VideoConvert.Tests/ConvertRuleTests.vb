@@ -53,6 +53,16 @@ Public Class ConvertRuleTests
         Dim line As String = Ui.CommandLine(9, isAudio:=True)
         Assert.Contains(" -acodec mp3 -ab 128000  -ar 44100 -ac 2", line)
         Assert.DoesNotContain("-vol", line)
+        Dim mp3 As ConvertSetting = FuncConvert.mySetting(9)
+        Dim rate As String = mp3.Setting_AudioBitRate
+        Try
+            mp3.Setting_AudioBitRate = "Auto"
+            Assert.Contains(" -acodec mp3  -ar 44100 -ac 2", Ui.CommandLine(9, isAudio:=True))
+        Finally
+            mp3.Setting_AudioBitRate = rate
+        End Try
+        ' The row's own name decides, whatever its case.
+        Assert.True(FuncConvert.isAudio("LOUD.MP3"))
     End Sub
 
     <Fact>
@@ -70,7 +80,7 @@ Public Class ConvertRuleTests
 
     <Fact>
     Public Sub MediaInfoReadsTheEncoderReport()
-        Dim info As MetaData = New MediaInfo(Ui.MakeClip("info.avi", 6, "352x288", "-c:v mpeg4")).GetMediaInfo
+        Dim info As MetaData = New MediaInfo(Ui.MakeClip("info, 1.avi", 6, "352x288", "-c:v mpeg4")).GetMediaInfo
         Assert.Equal(6, info.Duration)
         Assert.Equal(352, info.Width)
         Assert.Equal(288, info.Height)

@@ -68,6 +68,12 @@ Public Class ConvertTests
         main.Remove()
         Assert.Equal(2, main.ListView_Convert.Items.Count)
         Assert.False(Func.Config_ConvertAskDelete)
+        ' The remembered row is no longer selected: nothing is removed, the count stays.
+        main.ListView_Convert.Items(0).Selected = False
+        main.ListView_Convert.Items(1).Selected = True
+        FuncConvert.SelectedItemIndex = 0
+        main.Remove()
+        Assert.Equal(Lang.InfoMessage_frmMain_TaskCount & "2", main.lblJobs.Text)
         main.Clear()
         Assert.Equal(0, main.ListView_Convert.Items.Count)
         Func.Config_ConvertAskDelete = True
@@ -108,11 +114,28 @@ Public Class ConvertTests
         FuncConvert.SelectedItemIndex = 0
         Ui.Answer(Of frmConfirmationYesNo)(Sub(f) Ui.Click(f.btnYes))
         main.Remove()
-        ' DV PAL's "Auto" audio bit rate cannot be read as a number, so the MP3 row fails.
+        ' DV PAL takes no MP3 alone, so the encoder fails the MP3 row.
         Ui.ChooseProfile(7)
         Ui.ConvertAll()
         Assert.Equal("error", Row(0).Video_ConvertStatus)
         Assert.NotEqual("error", removed.Video_ConvertStatus)
+    End Sub
+
+    <Fact>
+    Public Sub RowRemovedDuringTheBatchIsLeftOut()
+        Dim output As String = Ui.NewBatch()
+        Drop(Ui.MakeClip("busy.avi", 60, "320x240", "-c:v mpeg4"), Ui.MakeClip("gone.avi", 2, "320x240", "-c:v mpeg4"))
+        Ui.ChooseProfile(3)
+        Func.Config_ConvertOpenFolder = False
+        Ui.Answer(Of frmConvertNote)(Sub(f) Ui.Click(f.btnLater))
+        Ui.Click(main.btnConvert)
+        Ui.PumpUntil(Function() VideoConvertModule.Convert_PID <> -1, 30)
+        main.ListView_Convert.Items(1).Selected = True
+        FuncConvert.SelectedItemIndex = 1
+        main._remove()
+        Ui.PumpUntil(Function() Not main.isConverting, 120)
+        Assert.Equal("complete", Row(0).Video_ConvertStatus)
+        Assert.False(File.Exists(Path.Combine(output, "gone.mp4")))
     End Sub
 
     <Fact>

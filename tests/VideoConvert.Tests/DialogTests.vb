@@ -74,6 +74,13 @@ Public Class DialogTests
         Ui.Click(main.btnSetting)
         Assert.Equal("640x480 25", seen.Last)
         Func.Config_Save_Convert(0)
+        ' A config.ini without DefaultIndex gives its values to the first profile.
+        Dim file As String = Func.Config_FileName
+        IO.File.WriteAllLines(file, IO.File.ReadAllLines(file).Where(Function(l) Not l.StartsWith("DefaultIndex=")).ToArray)
+        Dim saved As String = FuncConvert.mySetting(0).Setting_VideoBitRate
+        FuncConvert.mySetting(0).Setting_VideoBitRate = "Other"
+        Func.Read_Config()
+        Assert.Equal(saved, FuncConvert.mySetting(0).Setting_VideoBitRate)
     End Sub
 
     <Fact>
@@ -97,6 +104,47 @@ Public Class DialogTests
         Func.Save_Config()
         Assert.False(Func.FolderCanWrite("/proc"))
         Assert.True(Func.FolderCanWrite(folder))
+    End Sub
+
+    ''' <summary>Presses at (40, 10) and moves with the left button; True when the window keeps that point under the pointer.</summary>
+    Private Function Drag(ByVal f As Form) As Boolean
+        For Each name As String In {"MouseDown", "MouseMove"}
+            GetType(Control).GetMethod("On" & name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {New MouseEventArgs(MouseButtons.Left, 1, 40, 10, 0)})
+        Next
+        Return f.Location = Control.MousePosition - New Size(40, 10)
+    End Function
+
+    <Fact>
+    Public Sub BorderlessWindowsFollowTheDrag()
+        Using properties As New frmProperties
+            properties.Show()
+            Assert.True(Drag(properties))
+        End Using
+        Ui.NewBatch()
+        main.AddFiles(Ui.MakeClip("dragged.avi", 2, "320x240", "-c:v mpeg4"))
+        FuncConvert.SelectedItemIndex = 0
+        Dim followed As Boolean
+        Ui.Answer(Of frmTrim)(Sub(f)
+                                  followed = Drag(f)
+                                  Ui.Click(f.btnCancel)
+                              End Sub)
+        main.Trim()
+        Assert.True(followed)
+        ' The release that ends a drag leaves About open; Escape closes it, even from the link.
+        Dim about As New frmAbout
+        about.Show()
+        Assert.True(Drag(about))
+        Ui.Click(about)
+        Assert.True(about.Visible)
+        Dim escape As Message = Message.Create(about.llWebsite.Handle, &H100, New IntPtr(Keys.Escape), IntPtr.Zero)
+        GetType(Control).GetMethod("ProcessKeyMessage", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(about.llWebsite, {escape})
+        Assert.False(about.Visible)
+        ' A click without a drag closes it.
+        about = New frmAbout
+        about.Show()
+        GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(about, {New MouseEventArgs(MouseButtons.Left, 1, 40, 10, 0)})
+        Ui.Click(about)
+        Assert.False(about.Visible)
     End Sub
 
     <Fact>

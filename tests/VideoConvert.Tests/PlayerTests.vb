@@ -58,7 +58,7 @@ Public Class PlayerTests
         Dim row As ConvertParm = QueueOne("trim.avi", 6)
         Dim messages As New List(Of String)
         Ui.Answer(Of frmTrim)(Sub(f)
-                                  For Each times As String() In {({"00:00:06", "00:00:06"}), ({"00:00:01", "00:00:07"}), ({"00:00:03", "00:00:02"})}
+                                  For Each times As String() In {({"00:00:06", "00:00:06"}), ({"00:00:01", "00:00:07"}), ({"00:00:03", "00:00:02"}), ({"00:  :01", "00:00:03"})}
                                       f.txtStartTime.Text = times(0)
                                       f.txtEndTime.Text = times(1)
                                       Dim message = Ui.AnswerMessage()
@@ -72,7 +72,7 @@ Public Class PlayerTests
         main.Trim()
         ' The main window takes input again once the dialog is gone.
         Assert.True(main.Enabled)
-        Assert.Equal({Lang.trimError3.Trim, Lang.trimError4.Trim, Lang.trimError5.Trim}, messages.ToArray)
+        Assert.Equal({Lang.trimError3.Trim, Lang.trimError4.Trim, Lang.trimError5.Trim, Lang.trimError1.Trim}, messages.ToArray)
         Assert.Equal(2, row.Video_TrimmedLength)
         Assert.Equal("00:00:01", main.ListView_Convert.Items(0).SubItems(Position_Convert_StartTime).Text)
         Assert.Equal("00:00:02", main.ListView_Convert.Items(0).SubItems(Position_Convert_TrimmedLength).Text)

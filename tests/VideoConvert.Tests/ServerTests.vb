@@ -67,22 +67,26 @@ Public Class ServerTests
         Dim listener As New TcpListener(IPAddress.Loopback, 0)
         listener.Start()
         Dim request As String = ""
+        ' Two requests, each answered in the charset the header names.
         Dim server As New Threading.Thread(Sub()
-                                               Using client As TcpClient = listener.AcceptTcpClient(), reader As New StreamReader(client.GetStream)
-                                                   Dim line As String = reader.ReadLine
-                                                   While line <> ""
-                                                       request &= line & vbLf
-                                                       line = reader.ReadLine
-                                                   End While
-                                                   Dim body(511) As Char
-                                                   request &= New String(body, 0, reader.Read(body, 0, 512))
-                                                   Dim answer As Byte() = Text.Encoding.ASCII.GetBytes("HTTP/1.0 200 OK" & vbCrLf & "Content-Length: 2" & vbCrLf & vbCrLf & "OK")
-                                                   client.GetStream.Write(answer, 0, answer.Length)
-                                               End Using
+                                               For k As Integer = 1 To 2
+                                                   Using client As TcpClient = listener.AcceptTcpClient(), reader As New StreamReader(client.GetStream)
+                                                       Dim line As String = reader.ReadLine
+                                                       While line <> ""
+                                                           request &= line & vbLf
+                                                           line = reader.ReadLine
+                                                       End While
+                                                       Dim body(511) As Char
+                                                       request &= New String(body, 0, reader.Read(body, 0, 512))
+                                                       Dim answer As Byte() = Text.Encoding.GetEncoding("iso-8859-1").GetBytes("HTTP/1.0 200 OK" & vbCrLf & "Content-Type: text/plain; charset=iso-8859-1" & vbCrLf & "Content-Length: 4" & vbCrLf & vbCrLf & "café")
+                                                       client.GetStream.Write(answer, 0, answer.Length)
+                                                   End Using
+                                               Next
                                            End Sub)
         server.Start()
         Func.WebReportAddress = "http://127.0.0.1:" & CType(listener.LocalEndpoint, IPEndPoint).Port & "/report"
         Func.上报数据()
+        Assert.Equal("café", Func.myReport.上传升级通知())
         server.Join(5000)
         listener.Stop()
         Assert.StartsWith("POST /report", request)
