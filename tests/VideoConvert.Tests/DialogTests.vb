@@ -108,9 +108,8 @@ Public Class DialogTests
 
     ''' <summary>Presses at (40, 10) and moves with the left button; True when the window keeps that point under the pointer.</summary>
     Private Function Drag(ByVal f As Form) As Boolean
-        For Each name As String In {"MouseDown", "MouseMove"}
-            GetType(Control).GetMethod("On" & name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {New MouseEventArgs(MouseButtons.Left, 1, 40, 10, 0)})
-        Next
+        Ui.Mouse(f, "MouseDown", 40, 10)
+        Ui.Mouse(f, "MouseMove", 40, 10)
         Return f.Location = Control.MousePosition - New Size(40, 10)
     End Function
 
@@ -142,7 +141,7 @@ Public Class DialogTests
         ' A click without a drag closes it.
         about = New frmAbout
         about.Show()
-        GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(about, {New MouseEventArgs(MouseButtons.Left, 1, 40, 10, 0)})
+        Ui.Mouse(about, "MouseDown", 40, 10)
         Ui.Click(about)
         Assert.False(about.Visible)
     End Sub

@@ -13,10 +13,6 @@ Public Class PlayerTests
         Return FuncConvert.myConvertParm(CInt(main.ListView_Convert.Items(0).Tag))
     End Function
 
-    Private Sub Mouse(ByVal c As Control, ByVal name As String, ByVal x As Integer, ByVal y As Integer)
-        GetType(Control).GetMethod("On" & name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
-    End Sub
-
     <Fact>
     Public Sub PreviewPlaysSeeksAndStops()
         QueueOne("a-clip-with-a-very-long-name-for-the-title-label.avi", 5)
@@ -25,7 +21,7 @@ Public Class PlayerTests
         Assert.Equal(5, main.MacTrackBar1.Maximum)
         Ui.PumpUntil(Function() main.MacTrackBar1.Value >= 1, 5)
         main.MacTrackBar1.Value = 3
-        Mouse(main.MacTrackBar1, "MouseUp", 0, 0)
+        Ui.Mouse(main.MacTrackBar1, "MouseUp", 0, 0)
         Assert.InRange(main.VideoPlayer_Main.CurrentPosition, 3.0, 3.9)
         Ui.Click(main.btnPause)
         Assert.Equal("", main.lblTitle.Text)
@@ -134,10 +130,10 @@ Public Class PlayerTests
         Dim seen As New List(Of Integer)
         Ui.Answer(Of frmCrop)(Sub(f)
                                   Dim line As Label = f.myCropVideo.lblDragLeft, zero As Integer = line.Left
-                                  Mouse(line, "MouseDown", 0, 0)
-                                  Mouse(line, "MouseMove", 7, 0)
-                                  Mouse(line, "MouseMove", 5, 0)
-                                  Mouse(line, "MouseUp", 0, 0)
+                                  Ui.Mouse(line, "MouseDown", 0, 0)
+                                  Ui.Mouse(line, "MouseMove", 7, 0)
+                                  Ui.Mouse(line, "MouseMove", 5, 0)
+                                  Ui.Mouse(line, "MouseUp", 0, 0)
                                   seen.AddRange({line.Left - zero, f.myCropVideo.Crop_Left, CInt(f.NumericUpDown_left.Value)})
                                   Ui.Click(f.btnOK)
                               End Sub)

@@ -47,6 +47,11 @@ Public Module Ui
         GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Raises a left-button mouse event, e.g. (line, "MouseMove", 7, 0).</summary>
+    Public Sub Mouse(ByVal c As Control, ByVal name As String, ByVal x As Integer, ByVal y As Integer)
+        GetType(Control).GetMethod("On" & name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+    End Sub
+
     ''' <summary>Runs the action on the next visible form of type T, such as a modal dialog that the code under test opens.</summary>
     Public Sub Answer(Of T As Form)(ByVal action As Action(Of T))
         Answer(Of T)(Function(f) True, action)
