@@ -90,7 +90,7 @@ Public Class CropVideo
 
 #Region "DragDrop TOP"
 
-    Private Sub lblDragTop_Click(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblDragTop.MouseMove
+    Private Sub lblDragTop_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblDragTop.MouseMove
         If Me.DragTop Then
             ' e.Y is relative to the marker, so adding it moves the grey panel by the cursor's
             ' offset. The marker then follows the panel's bottom edge.
@@ -134,7 +134,7 @@ Public Class CropVideo
 
 #Region "DragDrop Bottom"
 
-    Private Sub lblDragBottom_Click(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblDragBottom.MouseMove
+    Private Sub lblDragBottom_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblDragBottom.MouseMove
         If Me.DragBottom Then
 
             lblDragBottom.Top = lblDragBottom.Top + e.Y
@@ -180,7 +180,7 @@ Public Class CropVideo
 
 #Region "DragDrop Left"
 
-    Private Sub lblDragLeft_Click(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblDragLeft.MouseMove
+    Private Sub lblDragLeft_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblDragLeft.MouseMove
         If Me.DragLeft Then
 
 
@@ -224,7 +224,7 @@ Public Class CropVideo
 
 #Region "DragDrop Right"
 
-    Private Sub lblDragRight_Click(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblDragRight.MouseMove
+    Private Sub lblDragRight_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblDragRight.MouseMove
         If Me.DragRight Then
             Panel_Right.Left = Panel_Right.Left + e.X
             lblDragRight.Left = lblDragRight.Left + e.X

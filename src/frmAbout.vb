@@ -14,7 +14,7 @@ Public Class frmAbout
         InitializeComponent()
         ' The form sees Escape first, even while the link label holds the focus.
         Me.KeyPreview = True
-        AddHandler MyBase.MouseDown, AddressOf frmMain_MouseDown
+        AddHandler MyBase.MouseDown, AddressOf frmAbout_MouseDown
     End Sub
 
     Private Sub frmAbout_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click
@@ -38,7 +38,7 @@ Public Class frmAbout
         openWebsite(AppWebsite)
     End Sub
 
-    Private Sub frmMain_MouseMove(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
+    Private Sub frmAbout_MouseMove(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Or e.Button = Windows.Forms.MouseButtons.Right Then
             ' Cursor at (500, 300) with offset (40, 10) puts the window at (460, 290).
             Dim pt As System.Drawing.Point = Sender.findform.MousePosition
@@ -46,7 +46,7 @@ Public Class frmAbout
             Sender.findform.Location = pt
         End If
     End Sub
-    Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub frmAbout_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         mouse_offset = New Point(e.X, e.Y)
         press_location = Me.Location
     End Sub

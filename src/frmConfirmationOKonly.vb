@@ -57,10 +57,10 @@ Public Class frmConfirmationOKonly
     Public Sub New()
         ' This call is required by the designer.
         InitializeComponent()
-        AddHandler MyBase.MouseDown, AddressOf frmMain_MouseDown
+        AddHandler MyBase.MouseDown, AddressOf frmConfirmationOKonly_MouseDown
     End Sub
 
-    Private Sub frmConfirmationUpdateNewest_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmConfirmationOKonly_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Both coordinates must be nonzero; a zero in either falls back to the default spot, so a
         ' box cannot be placed at x or y 0.
         If _left <> 0 And _top <> 0 Then
@@ -111,14 +111,14 @@ Public Class frmConfirmationOKonly
 
     Dim mouse_offset As Drawing.Point
 
-    Private Sub frmMain_MouseMove(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
+    Private Sub frmConfirmationOKonly_MouseMove(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Or e.Button = Windows.Forms.MouseButtons.Right Then
             Dim pt As System.Drawing.Point = Sender.findform.MousePosition
             pt.Offset(-mouse_offset.X, -mouse_offset.Y)
             Sender.findform.Location = pt
         End If
     End Sub
-    Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub frmConfirmationOKonly_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         mouse_offset = New Point(e.X, e.Y)
     End Sub
 

@@ -11,7 +11,7 @@ Public Class frmConfirmationYesNo
 
     Public Sub New()
         InitializeComponent()
-        AddHandler Me.MouseDown, AddressOf frmMain_MouseDown
+        AddHandler Me.MouseDown, AddressOf frmConfirmationYesNo_MouseDown
     End Sub
 
     WriteOnly Property Type() As _Type
@@ -107,14 +107,14 @@ Public Class frmConfirmationYesNo
         btnClose.Image = My.Resources.btn_Close_Normal
     End Sub
 
-    Private Sub frmMain_MouseMove(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
+    Private Sub frmConfirmationYesNo_MouseMove(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Or e.Button = Windows.Forms.MouseButtons.Right Then
             Dim myPoint As Point = Sender.findform.MousePosition
             myPoint.Offset(-mouse_offset.X, -mouse_offset.Y)
             Sender.findform.Location = myPoint
         End If
     End Sub
-    Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub frmConfirmationYesNo_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         mouse_offset = New Point(e.X, e.Y)
     End Sub
 

@@ -34,14 +34,14 @@ Partial Public Class frmConvertNote
     ''' cursor. For example, a press at (50,10) with the cursor at screen (600,400) moves the form
     ''' to (550,390).
     ''' </summary>
-    Private Sub frmMain_MouseMove(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
+    Private Sub frmConvertNote_MouseMove(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
         If e.Button = MouseButtons.Left Or e.Button = MouseButtons.Right Then
             Dim mousePos As Point = Sender.findform.MousePosition()
             mousePos.Offset(-mouse_offset.X, -mouse_offset.Y)
             Sender.findform.Location = mousePos
         End If
     End Sub
-    Private Sub frmMain_MouseDown(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
+    Private Sub frmConvertNote_MouseDown(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         mouse_offset = New Point(e.X, e.Y)
     End Sub
 #End Region
@@ -65,7 +65,7 @@ Partial Public Class frmConvertNote
         Me.Close()
     End Sub
 
-    Private Sub btnBuy_Click_1() Handles btnBuy.MyClick
+    Private Sub btnBuy_Click() Handles btnBuy.MyClick
         Buy()
         Me.Close()
     End Sub

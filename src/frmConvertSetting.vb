@@ -3,7 +3,7 @@ Public Class frmConvertSetting
 
     Public Sub New()
         InitializeComponent()
-        AddHandler Me.MouseDown, AddressOf frmMain_MouseDown
+        AddHandler Me.MouseDown, AddressOf frmConvertSetting_MouseDown
     End Sub
 
     Public Property Preset_SelectIndex() As Integer
@@ -180,7 +180,7 @@ Public Class frmConvertSetting
     ''' The form has no border, so it is dragged by its body with either mouse button. The form
     ''' keeps the cursor at mouse_offset from its top-left corner.
     ''' </summary>
-    Private Sub frmMain_MouseMove(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
+    Private Sub frmConvertSetting_MouseMove(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Or e.Button = Windows.Forms.MouseButtons.Right Then
             Dim mousePos As Point
             mousePos = Sender.findform.MousePosition
@@ -188,7 +188,7 @@ Public Class frmConvertSetting
             Sender.findform.Location = mousePos
         End If
     End Sub
-    Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub frmConvertSetting_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         mouse_offset = New Point(e.X, e.Y)
     End Sub
 
@@ -212,7 +212,7 @@ Public Class frmConvertSetting
         End If
     End Sub
 
-    Private Sub frmSetting_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmConvertSetting_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This is set at load so the profile cannot be typed, only picked from the list.
         cbbProfile.DropDownStyle = ComboBoxStyle.DropDownList
         cbbProfile.DropDownHeight = 400

@@ -14,7 +14,7 @@ Public Class frmCrop
 
     Public Sub New()
         InitializeComponent()
-        AddHandler Me.MouseDown, AddressOf frmMain_MouseDown
+        AddHandler Me.MouseDown, AddressOf frmCrop_MouseDown
     End Sub
 
     Public Sub Init_Player()
@@ -106,15 +106,15 @@ Public Class frmCrop
         NumericUpDown_bottom.Value = myCropVideo.Crop_Bottom
     End Sub
 
-    Private Sub mymyCropVideo_cropLeft(ByVal sender As Object, ByVal e As System.EventArgs) Handles myCropVideo.cropLeft
+    Private Sub myCropVideo_cropLeft(ByVal sender As Object, ByVal e As System.EventArgs) Handles myCropVideo.cropLeft
         NumericUpDown_left.Value = myCropVideo.Crop_Left
     End Sub
 
-    Private Sub mymyCropVideo_cropTop(ByVal sender As Object, ByVal e As System.EventArgs) Handles myCropVideo.cropTop
+    Private Sub myCropVideo_cropTop(ByVal sender As Object, ByVal e As System.EventArgs) Handles myCropVideo.cropTop
         NumericUpDown_top.Value = myCropVideo.Crop_Top
     End Sub
 
-    Private Sub mymyCropVideo_cropRight(ByVal sender As Object, ByVal e As System.EventArgs) Handles myCropVideo.cropRight
+    Private Sub myCropVideo_cropRight(ByVal sender As Object, ByVal e As System.EventArgs) Handles myCropVideo.cropRight
         NumericUpDown_right.Value = myCropVideo.Crop_Right
     End Sub
     Private Sub NumericUpDown_top_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown_top.ValueChanged
@@ -210,7 +210,7 @@ Public Class frmCrop
 #Region "配系窗体"
     'Drag window
     Private mouse_offset As Point
-    Private Sub frmMain_MouseMove(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
+    Private Sub frmCrop_MouseMove(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         If ((e.Button = MouseButtons.Left) Or (e.Button = MouseButtons.Right)) Then
             Dim mousePos As System.Drawing.Point = Sender.findform.MousePosition
             mousePos.Offset(-mouse_offset.X, -mouse_offset.Y)
@@ -219,7 +219,7 @@ Public Class frmCrop
             Sender.findform.Location = mousePos
         End If
     End Sub
-    Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub frmCrop_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         mouse_offset = New Point(e.X, e.Y)
     End Sub
 #End Region

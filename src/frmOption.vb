@@ -83,7 +83,7 @@ ReOpen:
     End Sub
 
     Private mouse_offset As Point
-    Private Sub frmMain_MouseMove(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
+    Private Sub frmOption_MouseMove(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Or e.Button = Windows.Forms.MouseButtons.Right Then
             ' Screen cursor minus the grab offset keeps the clicked point under the cursor. For
             ' example, grabbing at (40,10) with the cursor at (500,300) puts the form at
@@ -94,7 +94,7 @@ ReOpen:
         End If
     End Sub
 
-    Private Sub frmMain_MouseDown(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
+    Private Sub frmOption_MouseDown(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
         ' Client coordinates equal the offset from the window's top-left only because the form has
         ' no border or title bar.
         mouse_offset = New Point(e.X, e.Y)

@@ -3,7 +3,7 @@ Public Class frmReg
 
     Public Sub New()
         InitializeComponent()
-        AddHandler Me.MouseDown, AddressOf frmMain_MouseDown
+        AddHandler Me.MouseDown, AddressOf frmReg_MouseDown
     End Sub
 
     Private Sub 点击开始注册() Handles 注册.MyClick
@@ -50,7 +50,7 @@ Public Class frmReg
         End With
     End Sub
 
-    Private Sub frmRigistration_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmReg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         With Me
             .llsupportEmail.Text = AppSupportEmail
             ' These values override the designer's client size.
@@ -95,7 +95,7 @@ Public Class frmReg
         btnClose.Image = My.Resources.btn_Close_Normal
     End Sub
 
-    Private Sub frmMain_MouseMove(ByVal Sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
+    Private Sub frmReg_MouseMove(ByVal Sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Or e.Button = Windows.Forms.MouseButtons.Right Then
             ' The form has no border, so it is dragged by hand: it is placed at the screen cursor
             ' minus mouse_offset. With the cursor at (500, 300) and an offset of (40, 10), the
@@ -105,7 +105,7 @@ Public Class frmReg
             Sender.findform.Location = loc
         End If
     End Sub
-    Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub frmReg_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         mouse_offset = New Point(e.X, e.Y)
     End Sub
 

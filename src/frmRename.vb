@@ -33,7 +33,7 @@ Public Class frmRename
         End Set
     End Property
 
-    Private Sub frmConvert_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub frmRename_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         If Not _status = True Then
             _status = False
         End If
@@ -78,12 +78,12 @@ Public Class frmRename
 
 #Region "窗体移动"
     Dim mouse_offset As Point
-    Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
+    Private Sub frmRename_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         mouse_offset = e.Location
         '鼠标左键=1048576; 右键 = 2097152, 中键 = 4194304
     End Sub
 
-    Private Sub frmMain_MouseMove(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
+    Private Sub frmRename_MouseMove(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         Dim temp_Point As New Point
         If e.Button = MouseButtons.Left Or e.Button = MouseButtons.Right Then
             temp_Point = CType(Sender.findform.MousePosition, Point)

@@ -18,7 +18,7 @@ Public Class frmTrim
 #Region "My Form Move Code"
     Private mouse_offset As Point
 
-    Private Sub frmMain_MouseMove(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
+    Private Sub frmTrim_MouseMove(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
 
         Dim mousePos As Point
 
@@ -33,7 +33,7 @@ Public Class frmTrim
 
     End Sub
 
-    Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
+    Private Sub frmTrim_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
 
         ' Stores the click point so MouseMove can subtract it and keep that point under
         ' the cursor.

@@ -1,7 +1,7 @@
 Public Class myProfile
     Public Event myClick As EventHandler
     Private Const ItemContPerPage As Integer = 6
-    Private Sub SplitContainer1_Panel2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Click
+    Private Sub myProfile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Click
         Me.Visible = False
     End Sub
     Private Sub myProfile_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
