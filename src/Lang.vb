@@ -11,7 +11,7 @@ Module Lang
     ''' ReadLanguage builds the resource name from these entries, so each one needs an embedded
     ''' "VideoConvert.&lt;name&gt;.xml" file.
     ''' </summary>
-    Public Lnaguage() As String = {"English", "French", "German", "Italian"}
+    Public Languages() As String = {"English", "French", "German", "Italian"}
 
     Public toolAdd As String = "Add"
     Public toolTrim As String = "Trim"

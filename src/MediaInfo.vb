@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Results of one probe. Only MediaType, Duration, IsAduio, Width and Height are filled in by
+''' Results of one probe. Only MediaType, Duration, IsAudio, Width and Height are filled in by
 ''' MediaInfo.
 ''' </summary>
 Public Class MetaData
@@ -12,7 +12,7 @@ Public Class MetaData
     ''' Stays True until a video stream line is seen, so a file with no video stream is reported as
     ''' audio.
     ''' </summary>
-    Private _general_isaduio As Boolean = True
+    Private _general_isaudio As Boolean = True
     Private _general_isflv As Boolean = False
     Private _video_width As Int32 = 0
     Private _video_height As Int32 = 0
@@ -32,12 +32,12 @@ Public Class MetaData
 
     End Property
 
-    Public Property IsAduio() As Boolean
+    Public Property IsAudio() As Boolean
         Get
-            Return _general_isaduio
+            Return _general_isaudio
         End Get
         Set(ByVal value As Boolean)
-            _general_isaduio = value
+            _general_isaudio = value
         End Set
     End Property
 
@@ -169,7 +169,7 @@ Public Class MediaInfo
                 ' part "1280x720 [SAR 1:1 DAR 16:9]" is cut at its first space, giving width 1280
                 ' and height 720. If several parts qualify, the last one wins.
                 If outPutText.StartsWith("Stream #") And outPutText.Contains("Video") Then
-                    _media_info.IsAduio = False
+                    _media_info.IsAudio = False
                     Dim contents() As String = outPutText.Split(","c)
                     Dim output_size As String = ""
                     Dim tmp_array() As String

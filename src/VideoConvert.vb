@@ -18,7 +18,7 @@ Public Class ConvertParm
     Private _width As Integer = 0
     Private _height As Integer = 0
     Private _cropTop As Short = 0
-    Private _cropButton As Short = 0
+    Private _cropBottom As Short = 0
     Private _cropLeft As Short = 0
     Private _cropRight As Short = 0
 
@@ -151,12 +151,12 @@ Public Class ConvertParm
             _cropTop = value
         End Set
     End Property
-    Public Property Video_CropButton() As Integer
+    Public Property Video_CropBottom() As Integer
         Get
-            Return _cropButton
+            Return _cropBottom
         End Get
         Set(ByVal value As Integer)
-            _cropButton = value
+            _cropBottom = value
         End Set
     End Property
     Public Property Video_CropLeft() As Integer

@@ -56,7 +56,7 @@ Public Class frmCrop
             ' put in _url or _top.._right.
             ._url = myConvertParm(_ID).Video_FullNameInput
             ._top = myConvertParm(_ID).Video_CropTop
-            ._bottom = myConvertParm(_ID).Video_CropButton
+            ._bottom = myConvertParm(_ID).Video_CropBottom
             ._left = myConvertParm(_ID).Video_CropLeft
             ._right = myConvertParm(_ID).Video_CropRight
             .Video_Length = myConvertParm(_ID).Video_PlayTime_Sec
@@ -177,7 +177,7 @@ Public Class frmCrop
             'Preservation is set to the video properties
             With myConvertParm(_ID)
                 .Video_CropTop = _nnumTop
-                .Video_CropButton = _nnumBottom
+                .Video_CropBottom = _nnumBottom
                 .Video_CropLeft = _nnumLeft
                 .Video_CropRight = _nnumRight
             End With

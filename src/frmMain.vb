@@ -261,7 +261,7 @@ Public Class frmMain
                 .Video_TrimmedEndTime = playTime
                 .Video_TrimmedLength = playSec
                 .Video_CropTop = 0
-                .Video_CropButton = 0
+                .Video_CropBottom = 0
                 .Video_CropLeft = 0
                 .Video_CropRight = 0
                 .Width = metaData.Width
@@ -426,7 +426,7 @@ Public Class frmMain
         Dim language As String
         Dim i As ToolStripMenuItem
         With Me.LanguageToolStripMenuItem
-            For Each language In Lang.Lnaguage
+            For Each language In Lang.Languages
                 i = New ToolStripMenuItem
                 i.CheckOnClick = False
                 AddHandler i.Click, AddressOf ChangeLanguage
@@ -785,7 +785,7 @@ Public Class frmMain
                 Convert_ProgressBar = PB_Convert
                 Convert_OutputInfomation = lblConvert_Output
                 Convert_CropTop = myConvertParm(ID).Video_CropTop
-                Convert_CropBottom = myConvertParm(ID).Video_CropButton
+                Convert_CropBottom = myConvertParm(ID).Video_CropBottom
                 Convert_CropLeft = myConvertParm(ID).Video_CropLeft
                 Convert_CropRight = myConvertParm(ID).Video_CropRight
                 If isAudio(myConvertParm(ID).Video_NameInput) Then

@@ -84,11 +84,11 @@ Public Class ConvertRuleTests
         Assert.Equal(6, info.Duration)
         Assert.Equal(352, info.Width)
         Assert.Equal(288, info.Height)
-        Assert.False(info.IsAduio)
+        Assert.False(info.IsAudio)
         Assert.Equal("avi", info.MediaType)
         info = New MediaInfo(Ui.MakeClip("info.mp3", 5, "")).GetMediaInfo
         Assert.Equal(5, info.Duration)
-        Assert.True(info.IsAduio)
+        Assert.True(info.IsAudio)
     End Sub
 
     <Fact>

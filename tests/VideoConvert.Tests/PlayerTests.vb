@@ -117,7 +117,7 @@ Public Class PlayerTests
         Assert.True(main.Enabled)
         Assert.Equal(20, typed)
         Assert.Equal(Lang.cropErrorInfo.Trim, message())
-        Assert.Equal({20, 20, 20, 20}, {row.Video_CropTop, row.Video_CropButton, row.Video_CropLeft, row.Video_CropRight})
+        Assert.Equal({20, 20, 20, 20}, {row.Video_CropTop, row.Video_CropBottom, row.Video_CropLeft, row.Video_CropRight})
         ' The WMV profile keeps the source size, so the output shows the crop: 320-40 by 240-40.
         Ui.ChooseProfile(4)
         Ui.ConvertAll()
