@@ -230,20 +230,17 @@ Module VideoConvertModule
         ' The preset id is added to the report before any encoding starts, so jobs that later fail
         ' are still counted.
         Func.myReport.ReportConvert_Format &= Convert_Parm_ID & ","
-        Dim vbitRate As String, videoParm As String, CameraHistoryParm As String
-        Dim offerEncodeParm As String
-        Dim offerCropEncodeParm As String
-        Dim offerLowEncodeParm As String
-        vbitRate = ""
+        Dim audioParm As String, videoParm As String, trimParm As String
+        audioParm = ""
         videoParm = ""
         ShowStatus(_Status.Convert_Converting1)
         ' Trimming options are added only when the trimmed length differs from the full duration.
         ' For example, a total of 120, a length of 30 and a start of "00:00:10" give " -ss
         ' 00:00:10 -t 30 ". They follow the input, so they act as output options.
         If Convert_TotalDuration = Convert_TrimmedLength Then
-            CameraHistoryParm = ""
+            trimParm = ""
         Else
-            CameraHistoryParm = " -ss " & Convert_TrimmedStartTime & " -t " & Convert_TrimmedLength & " "
+            trimParm = " -ss " & Convert_TrimmedStartTime & " -t " & Convert_TrimmedLength & " "
         End If
         Select Case FuncConvert.mySetting(Convert_Parm_ID).Setting_ExtName.ToLower
 
@@ -251,25 +248,22 @@ Module VideoConvertModule
 
                 ' Fixed quantizers: Best uses 3, Medium uses 4 and Low uses 5. Any other bitrate
                 ' value adds no quantizer option at all.
-                offerEncodeParm = " -qmin 3 -qmax 3 "
-                offerCropEncodeParm = " -qmin 4 -qmax 4 "
-                offerLowEncodeParm = " -qmin 5 -qmax 5 "
-                Dim offerVbitrateParm As String
+                Dim qualityParm As String
                 Dim videoSizeParm As String
                 With FuncConvert.mySetting(Convert_Parm_ID)
                     videoSizeParm = " -s " & .Setting_VideoWidth & "x" & .Setting_VideoHeight & " "
 
                     ' AMV and MTV audio is always 22050 Hz mono, whatever the preset's audio
                     ' settings are.
-                    vbitRate = "  -ar 22050 -ac 1 "
-                    offerVbitrateParm = ""
+                    audioParm = "  -ar 22050 -ac 1 "
+                    qualityParm = ""
                     Select Case .Setting_VideoBitRate
                         Case "Best"
-                            offerVbitrateParm = offerEncodeParm
+                            qualityParm = " -qmin 3 -qmax 3 "
                         Case "Medium"
-                            offerVbitrateParm = offerCropEncodeParm
+                            qualityParm = " -qmin 4 -qmax 4 "
                         Case "Low"
-                            offerVbitrateParm = offerLowEncodeParm
+                            qualityParm = " -qmin 5 -qmax 5 "
                     End Select
                     Dim aspectParm As String = ""
                     If .Setting_VideoAspect = "Auto" Then
@@ -278,22 +272,22 @@ Module VideoConvertModule
                         aspectParm = " -aspect " & .Setting_VideoAspect & " "
                     End If
                     videoParm = videoSizeParm & " -vcodec " & .Setting_VideoEncoder & _
-                                                                 offerVbitrateParm & _
+                                                                 qualityParm & _
                                                                  " -r " & .Setting_VideoFrameRate & aspectParm
                 End With
 
                 ' The argument order is input, video options, audio options, trim, -y (overwrite),
                 ' then output. Chr(34) quotes both paths so that spaces in them survive.
-                Convert_Parm_Str = " -i " & Chr(34) & Convert_InputFile & Chr(34) & videoParm & vbitRate & _
-                        CameraHistoryParm & " -y " & Chr(34) & Convert_OutputFile & Chr(34)
+                Convert_Parm_Str = " -i " & Chr(34) & Convert_InputFile & Chr(34) & videoParm & audioParm & _
+                        trimParm & " -y " & Chr(34) & Convert_OutputFile & Chr(34)
 
                 ' MTV is encoded to the output name plus ".amv". It is renamed to the requested
                 ' name only after the encoder exits, further below. Both steps must change
                 ' together.
                 If FuncConvert.mySetting(Convert_Parm_ID).Setting_ExtName.ToLower = "mtv" Then
                     Convert_Parm_Str = " -i " & Chr(34) & Convert_InputFile & Chr(34) & _
-                        videoParm & vbitRate & _
-                        CameraHistoryParm & " -y " & Chr(34) & Convert_OutputFile & ".amv" & Chr(34)
+                        videoParm & audioParm & _
+                        trimParm & " -y " & Chr(34) & Convert_OutputFile & ".amv" & Chr(34)
                 End If
 
             Case Else
@@ -343,19 +337,19 @@ Module VideoConvertModule
                                 AudioEncoder = "libmp3lame"
                             End If
                             If .Setting_AudioBitRate = "Auto" Then
-                                vbitRate = "-acodec " & AudioEncoder & " -ar " & .Setting_AudioSampleRate & " -ac " & CStr(channels)
+                                audioParm = "-acodec " & AudioEncoder & " -ar " & .Setting_AudioSampleRate & " -ac " & CStr(channels)
                             Else
                                 ' The preset gives the bitrate in kbps and the encoder expects
                                 ' bps, so "128" becomes 128000. A non-numeric value other than
                                 ' Auto throws here, before the encoder is started.
-                                vbitRate = "-acodec " & AudioEncoder & " -ab " & CDbl(.Setting_AudioBitRate) * 1000 & " -ar " & .Setting_AudioSampleRate & " -ac " & CStr(channels)
+                                audioParm = "-acodec " & AudioEncoder & " -ab " & CDbl(.Setting_AudioBitRate) * 1000 & " -ar " & .Setting_AudioSampleRate & " -ac " & CStr(channels)
                             End If
 
                             ' This volume option is added only in this branch. The audio-only
                             ' branch below never adds it.
-                            vbitRate &= " -vol 512 "
+                            audioParm &= " -vol 512 "
                         Else
-                            vbitRate = " -an "
+                            audioParm = " -an "
                         End If
 
                         '-Video
@@ -448,31 +442,31 @@ Module VideoConvertModule
                         End If
                     End With
 
-                    Convert_Parm_Str = " -i " & Chr(34) & Convert_InputFile & Chr(34) & videoParm & vbitRate & CameraHistoryParm & " -y " & Chr(34) & Convert_OutputFile & Chr(34)
+                    Convert_Parm_Str = " -i " & Chr(34) & Convert_InputFile & Chr(34) & videoParm & audioParm & trimParm & " -y " & Chr(34) & Convert_OutputFile & Chr(34)
                     ' DV output ignores every video, audio and crop setting. A preset height of
                     ' 576 selects PAL, and any other height selects NTSC.
                     If FuncConvert.mySetting(Convert_Parm_ID).Setting_ExtName.ToLower = "dv" Then
                         If FuncConvert.mySetting(Convert_Parm_ID).Setting_VideoHeight = 576 Then
-                            Convert_Parm_Str = " -i " & Chr(34) & Convert_InputFile & Chr(34) & " -target pal-dv " & CameraHistoryParm & " -y " & Chr(34) & Convert_OutputFile & Chr(34)
+                            Convert_Parm_Str = " -i " & Chr(34) & Convert_InputFile & Chr(34) & " -target pal-dv " & trimParm & " -y " & Chr(34) & Convert_OutputFile & Chr(34)
                         Else
-                            Convert_Parm_Str = " -i " & Chr(34) & Convert_InputFile & Chr(34) & " -target ntsc-dv " & CameraHistoryParm & " -y " & Chr(34) & Convert_OutputFile & Chr(34)
+                            Convert_Parm_Str = " -i " & Chr(34) & Convert_InputFile & Chr(34) & " -target ntsc-dv " & trimParm & " -y " & Chr(34) & Convert_OutputFile & Chr(34)
                         End If
                     End If
 
                 Else
                     '---------Audio only
-                    Dim tmp_Channel As String
+                    Dim channels As String
                     With FuncConvert.mySetting(Convert_Parm_ID)
                         If .Setting_AudioChannel = "Stereo" Then
-                            tmp_Channel = 2
+                            channels = 2
                         Else
-                            tmp_Channel = 1
+                            channels = 1
                         End If
                         ' A bitrate of "Auto" passes no -ab, as for video input. The encoder name
                         ' is not mapped to libmp3lame here.
-                        vbitRate = " -acodec " & .Setting_AudioEncoder.ToLower & If(.Setting_AudioBitRate = "Auto", "", " -ab " & _
-                            CDbl(.Setting_AudioBitRate) * 1000) & "  -ar " & .Setting_AudioSampleRate & " -ac " & tmp_Channel
-                        Convert_Parm_Str = " -i " & Chr(34) & Convert_InputFile & Chr(34) & vbitRate & CameraHistoryParm & " -y " & Chr(34) & Convert_OutputFile & Chr(34)
+                        audioParm = " -acodec " & .Setting_AudioEncoder.ToLower & If(.Setting_AudioBitRate = "Auto", "", " -ab " & _
+                            CDbl(.Setting_AudioBitRate) * 1000) & "  -ar " & .Setting_AudioSampleRate & " -ac " & channels
+                        Convert_Parm_Str = " -i " & Chr(34) & Convert_InputFile & Chr(34) & audioParm & trimParm & " -y " & Chr(34) & Convert_OutputFile & Chr(34)
                     End With
                 End If
         End Select
