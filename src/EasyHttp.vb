@@ -23,8 +23,6 @@ Public Class EasyHttp
         Dim rs As Stream = Nothing
         Dim res As String = Nothing
         Dim ascii As ASCIIEncoding = New ASCIIEncoding, arrPost As Byte() = Nothing
-        ' ======= 网络状态（Cookie等） ========
-        Dim cookie As New CookieContainer
 
         With http
             ' Substring(5) strips the "HTTP_" prefix from the enum name, so members must stay

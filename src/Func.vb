@@ -384,11 +384,8 @@ Module Func
         Try
             ' With Append set to False the log file is truncated. All calls shown pass True.
             Dim myStreamWriter As New StreamWriter(Path_Log, Append)
-            Dim NowTime As Date = Now
-            Dim textLine As String = ""
-            Dim currenttime As String = ""
             With myStreamWriter
-                .WriteLine(NowTime & " : " & LogContent)
+                .WriteLine(Now & " : " & LogContent)
                 .Flush()
                 .Close()
             End With

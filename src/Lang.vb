@@ -346,13 +346,13 @@ Module Lang
             ' Only columns 1 to 7 are retitled, and column 0 keeps its designer text. Each header
             ' gets one leading space back after the Trim.
             With .ListView_Convert
-                .Columns(1).Text = " " & listStatus
-                .Columns(2).Text = " " & listSource
-                .Columns(3).Text = " " & listSize
-                .Columns(4).Text = " " & listDuration
-                .Columns(5).Text = " " & listStartTime
-                .Columns(6).Text = " " & listTrimmedLength
-                .Columns(7).Text = " " & listOutput
+                .Columns(Position_Convert_Status).Text = " " & listStatus
+                .Columns(Position_Convert_FileName).Text = " " & listSource
+                .Columns(Position_Convert_Size).Text = " " & listSize
+                .Columns(Position_Convert_Duratiion).Text = " " & listDuration
+                .Columns(Position_Convert_StartTime).Text = " " & listStartTime
+                .Columns(Position_Convert_TrimmedLength).Text = " " & listTrimmedLength
+                .Columns(Position_Convert_OutputFile).Text = " " & listOutput
             End With
 
             .btnSetting.Title = btnSetting
@@ -436,7 +436,7 @@ Module Lang
             .Label1.Text = msg11
             ' This turns the "#" markers in msg12 into real line breaks.
             .Label2.Text = msg12.Replace("#", vbCrLf)
-            Dim width1, width2, width3, left1, left2, left3 As Integer
+            Dim width1 As Integer
             .btnRegister.Title = btnRegister
             .btnLater.Title = btnLater
             .btnBuy.Title = btnOrder
@@ -541,7 +541,7 @@ Module Lang
 
         'Reg
         With frmReg
-            Dim width1, width2, width3, left1, left2, left3 As Integer
+            Dim width1 As Integer
 
             .Text = lblregText
             .Label3.Text = lblregText

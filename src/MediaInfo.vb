@@ -144,7 +144,7 @@ Public Class MediaInfo
     Private Sub OutputDataHandler(ByVal sendingProcess As Object, ByVal outLine As DataReceivedEventArgs)
         Try
             If Not String.IsNullOrEmpty(outLine.Data) Then
-                Dim outPutText As String = outLine.Data.ToString.Trim
+                Dim outPutText As String = outLine.Data.Trim
                 If outPutText.StartsWith("Input") And outPutText.Contains("#") Then
                     ' Example: "Input #0, flv, from 'a.flv':" becomes "flv". A list such as
                     ' "mov,mp4,m4a" is kept whole, up to the ", from '" before the file name.
@@ -171,7 +171,6 @@ Public Class MediaInfo
                 If outPutText.StartsWith("Stream #") And outPutText.Contains("Video") Then
                     _media_info.IsAudio = False
                     Dim contents() As String = outPutText.Split(","c)
-                    Dim output_size As String = ""
                     Dim tmp_array() As String
                     For Each p As String In contents
                         p = p.Trim
@@ -185,7 +184,6 @@ Public Class MediaInfo
                                 ' index 1 exists.
                                 tmp_array = p.Split("x"c)
                                 If IsNumeric(tmp_array(0)) And IsNumeric(tmp_array(1)) Then
-                                    output_size = p
                                     _media_info.Width = CInt(tmp_array(0))
                                     _media_info.Height = CInt(tmp_array(1))
                                 End If

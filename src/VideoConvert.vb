@@ -562,7 +562,7 @@ Module VideoConvertModule
                 ' Stream description lines are logged so the input and output formats appear in
                 ' the log.
                 If outLine.Data.Trim.StartsWith("Stream") Then
-                    Func.Log(outLine.Data.ToString, True)
+                    Func.Log(outLine.Data, True)
                 End If
                 ' Lines starting with "frame" or "size" mean the job is still converting. A line
                 ' starting with "video" means it finished, and one starting with "Could" means it
@@ -575,12 +575,12 @@ Module VideoConvertModule
                         ShowStatus(_Status.Convert_Complete)
                     Else
                         ShowStatus(_Status.Convert_Error)
-                        Func.Log(outLine.Data.ToString, True)
+                        Func.Log(outLine.Data, True)
                     End If
                     ' Lines starting with "video" and "Could" also reach ShowProgress, which
                     ' resets the bar to 0 for them.
-                    ShowProgress(outLine.Data.ToString)
-                    Convert_OutputInfomation.Text = outLine.Data.ToString
+                    ShowProgress(outLine.Data)
+                    Convert_OutputInfomation.Text = outLine.Data
                 End If
             End If
         Catch ex As Exception

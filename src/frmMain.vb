@@ -72,16 +72,11 @@ Public Class frmMain
     ''' Gives the borderless window a system menu and a minimize box through the raw window style.
     ''' </summary>
     Private Sub NoneBorder()
-        Dim xStyle As Integer
-        Dim xEx As Integer
         Const WS_SYSMENU = &H80000
         Const WS_MINIMIZEBOX = &H20000
-        xStyle = WS_SYSMENU
-        xEx = WS_MINIMIZEBOX
-        Dim r As Integer = 0
         ' -16 is GWL_STYLE. The whole style is replaced by these two bits, so any style set before
         ' this call is dropped.
-        Call SetWindowLong(New Runtime.InteropServices.HandleRef(Me, Me.Handle), (-16), r Or xStyle Or xEx)
+        Call SetWindowLong(New Runtime.InteropServices.HandleRef(Me, Me.Handle), (-16), WS_SYSMENU Or WS_MINIMIZEBOX)
     End Sub
 
     ''' <summary>
@@ -133,8 +128,8 @@ Public Class frmMain
                 .Add(" " & Lang.listOutput, 165)
                 ' Header image 0 is "checked" in ImageList_Checked. ColumnClickedEvent uses this
                 ' index to toggle all rows.
-                .Item(0).CheckBoxes = True
-                .Item(0).ImageIndex = 0
+                .Item(Position_Convert_Checked).CheckBoxes = True
+                .Item(Position_Convert_Checked).ImageIndex = 0
             End With
             '更新部分
             ToolStripMenuItem7.Visible = False
@@ -233,10 +228,10 @@ Public Class frmMain
                     ' AMV inputs are queued unchecked. UnChecked then keeps them from being
                     ' checked, so they can be previewed but not converted.
                     If System.IO.Path.GetExtension(fullName_input).ToLower = ".amv" Then
-                        .SubItems(0).Checked = False
-                        AddHandler .SubItems(0).ChangedEvent, AddressOf UnChecked
+                        .SubItems(Position_Convert_Checked).Checked = False
+                        AddHandler .SubItems(Position_Convert_Checked).ChangedEvent, AddressOf UnChecked
                     Else
-                        .SubItems(0).Checked = True
+                        .SubItems(Position_Convert_Checked).Checked = True
                     End If
                 End With
 
@@ -513,7 +508,7 @@ Public Class frmMain
                 ' SWF inputs are refused before frmTrim opens.
                 Dim ID As Int16 = Convert.ToInt16(ListView_Convert.Items(SelectedItemIndex).Tag)
 
-                If myConvertParm(ID).Video_FullNameInput.ToLower.ToString.EndsWith("swf") Then
+                If myConvertParm(ID).Video_FullNameInput.ToLower.EndsWith("swf") Then
                     myMsgBox("Flash(swf) file couldn't trim", frmConfirmationOKonly._Stly.ErrorImage, 0, 0, False)
 
                     Exit Sub
@@ -539,10 +534,9 @@ Public Class frmMain
                 MacTrackBar1.Value = 0
                 Dim ID As Int16 = Convert.ToInt16(ListView_Convert.SelectedItems(0).Tag)
                 Dim fileInputName As String = myConvertParm(ID).Video_FullNameInput
-                Dim file_Vob As Boolean = False
 
 
-                If myConvertParm(ID).Video_FullNameInput.ToLower.ToString.EndsWith("swf") Then
+                If myConvertParm(ID).Video_FullNameInput.ToLower.EndsWith("swf") Then
                     myMsgBox("Flash(swf) file couldn't crop", frmConfirmationOKonly._Stly.ErrorImage, 0, 0, False)
 
                     Exit Sub
@@ -554,7 +548,6 @@ Public Class frmMain
                 ' there is no picture to crop.
                 For iNum = 0 To UBound(extNameAudio)
                     If fileInputName.ToLower.EndsWith(extNameAudio(iNum)) Then
-                        file_Vob = True
                         myMsgBox("Audio file couldn't crop", frmConfirmationOKonly._Stly.ErrorImage, 0, 0, False)
 
                         Exit Sub
@@ -803,17 +796,10 @@ Public Class frmMain
                     ' Only AMV and MTV targets get the two-pass handling for MOV input. Every
                     ' other case converts in one pass.
                     If outFileExt = "amv" Or outFileExt = "mtv" Then
-                        Dim mov_Convert_Need As Boolean = False
-
                         If inFileExt.ToLower = "mov" Then
-                            mov_Convert_Need = True
-                        End If
-
-                        If mov_Convert_Need Then
                             ' First pass: convert the MOV with profile index 4 to an intermediate
                             ' file.
-                            Dim Convert_Parm_ID_backup As Integer = 4
-                            Convert_Parm_ID = Convert_Parm_ID_backup
+                            Convert_Parm_ID = 4
 
                             ' The intermediate name is the final name plus ".wmv". For example,
                             ' "clip.amv" gives "clip.amv.wmv" in the output folder.
@@ -982,10 +968,10 @@ Public Class frmMain
     ''' to match.
     ''' </summary>
     Private Sub ListView_Convert_ColumnClickedEvent(ByVal source As Object, ByVal e As GlacialComponents.Controls.ClickEventArgs) Handles ListView_Convert.ColumnClickedEvent
-        If e.ColumnIndex = 0 Then
+        If e.ColumnIndex = Position_Convert_Checked Then
             Dim i As Integer
             Dim bChecked As Boolean = False
-            With ListView_Convert.Columns(0)
+            With ListView_Convert.Columns(Position_Convert_Checked)
                 If .ImageIndex = 1 Then
                     .ImageIndex = 0
                     bChecked = True
@@ -1470,7 +1456,7 @@ Jump:
         VideoPlayer_Main.Stop_Video(True)
         picAD.Visible = True
         MacTrackBar1.Value = 0
-        If myConvertParm(ID).Video_FullNameInput.ToLower.ToString.EndsWith("swf") Then
+        If myConvertParm(ID).Video_FullNameInput.ToLower.EndsWith("swf") Then
             Exit Sub
         End If
 

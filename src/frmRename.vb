@@ -86,7 +86,7 @@ Public Class frmRename
     Private Sub frmRename_MouseMove(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         Dim temp_Point As New Point
         If e.Button = MouseButtons.Left Or e.Button = MouseButtons.Right Then
-            temp_Point = CType(Sender.findform.MousePosition, Point)
+            temp_Point = Sender.findform.MousePosition
             ' Subtracting the grab point keeps the same spot of the form under the cursor.
             temp_Point.Offset(-mouse_offset.X, -mouse_offset.Y)
             Sender.findform.Location = temp_Point
