@@ -209,7 +209,7 @@ Module FuncConvert
 	Public Position_Convert_Status As Short = 0 + offset
 	Public Position_Convert_FileName As Short = 1 + offset
 	Public Position_Convert_Size As Short = 2 + offset
-	Public Position_Convert_Duratiion As Short = 3 + offset
+	Public Position_Convert_Duration As Short = 3 + offset
 	Public Position_Convert_StartTime As Short = 4 + offset
 	Public Position_Convert_TrimmedLength As Short = 5 + offset
 	Public Position_Convert_OutputFile As Short = 6 + offset

@@ -349,7 +349,7 @@ Module Lang
                 .Columns(Position_Convert_Status).Text = " " & listStatus
                 .Columns(Position_Convert_FileName).Text = " " & listSource
                 .Columns(Position_Convert_Size).Text = " " & listSize
-                .Columns(Position_Convert_Duratiion).Text = " " & listDuration
+                .Columns(Position_Convert_Duration).Text = " " & listDuration
                 .Columns(Position_Convert_StartTime).Text = " " & listStartTime
                 .Columns(Position_Convert_TrimmedLength).Text = " " & listTrimmedLength
                 .Columns(Position_Convert_OutputFile).Text = " " & listOutput

@@ -220,7 +220,7 @@ Public Class frmMain
 
                     .SubItems(Position_Convert_FileName).Text = fileName_input
                     .SubItems(Position_Convert_Size).Text = fileSize
-                    .SubItems(Position_Convert_Duratiion).Text = playTime
+                    .SubItems(Position_Convert_Duration).Text = playTime
                     .SubItems(Position_Convert_StartTime).Text = "00:00:00"
                     .SubItems(Position_Convert_TrimmedLength).Text = playTime
                     .SubItems(Position_Convert_OutputFile).Text = fileName_output
@@ -1619,12 +1619,12 @@ Jump:
     ''' Returns True when any of the three listed framework setup keys exists under HKLM.
     ''' </summary>
     Private Function InstalledDotNet() As Boolean
-        Dim UpdateKey, SPKey, tKey As RegistryKey
+        Dim v20Key, v30Key, tKey As RegistryKey
         tKey = Registry.LocalMachine
-        UpdateKey = tKey.OpenSubKey("SOFTWARE\Microsoft\NET Framework Setup\NDP\v2.0.50727", False)
-        SPKey = tKey.OpenSubKey("SOFTWARE\Microsoft\NET Framework Setup\NDP\v3.0", False)
+        v20Key = tKey.OpenSubKey("SOFTWARE\Microsoft\NET Framework Setup\NDP\v2.0.50727", False)
+        v30Key = tKey.OpenSubKey("SOFTWARE\Microsoft\NET Framework Setup\NDP\v3.0", False)
         tKey = tKey.OpenSubKey("SOFTWARE\Microsoft\NET Framework Setup\NDP\v3.5", False)
-        If UpdateKey Is Nothing And SPKey Is Nothing And tKey Is Nothing Then
+        If v20Key Is Nothing And v30Key Is Nothing And tKey Is Nothing Then
             Return False
         Else
             Return True

@@ -311,15 +311,9 @@ Public Class frmTrim
         Dim wrStartTime_Minute As Short
         Dim wrStartTime_Second As Short
 
-        Dim wrTrimLength_Hour As Short
-        Dim wrTrimLength_Minute As Short
-        Dim wrTrimLength_Second As Short
-
 
         Dim wrStartTimeParm() = StartTime.Split(":")
         Dim wrEndTimeParm() = EndTime.Split(":")
-        ' The video's length is the upper bound for both new times.
-        Dim wrTrimLength() = GetLength(Video_Length).Split(":")
 
         Try
             wrStartTime_Hour = wrStartTimeParm(0)
@@ -339,24 +333,19 @@ Public Class frmTrim
             Exit Sub
         End Try
 
-        wrTrimLength_Hour = wrTrimLength(0)
-        wrTrimLength_Minute = wrTrimLength(1)
-        wrTrimLength_Second = wrTrimLength(2)
-
 
         Dim TimeStart As Long = wrStartTime_Hour * 60 * 60 + wrStartTime_Minute * 60 + wrStartTime_Second
         Dim TimeEnd As Long = wrEndTime_Hour * 60 * 60 + wrEndTime_Minute * 60 + wrEndTime_Second
-        Dim TrimLength As Long = wrTrimLength_Hour * 60 * 60 + wrTrimLength_Minute * 60 + wrTrimLength_Second
 
 
-        ' The start must be below the bound, the end may equal it, and the start must come before
-        ' the end.
-        If TimeStart >= TrimLength Then
+        ' The video's length is the upper bound for both new times. The start must be below the
+        ' bound, the end may equal it, and the start must come before the end.
+        If TimeStart >= Video_Length Then
             Func.myMsgBox(Lang.trimError3, frmConfirmationOKonly._Stly.ErrorImage, 0, 0, False)
             Exit Sub
         End If
 
-        If TimeEnd > TrimLength Then
+        If TimeEnd > Video_Length Then
             Func.myMsgBox(Lang.trimError4, frmConfirmationOKonly._Stly.ErrorImage, 0, 0, False)
             Exit Sub
         End If

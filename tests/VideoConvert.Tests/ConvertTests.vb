@@ -30,7 +30,7 @@ Public Class ConvertTests
         With main.ListView_Convert
             Assert.Equal(2, .Items.Count)
             Assert.Equal("add.avi", .Items(0).SubItems(Position_Convert_FileName).Text)
-            Assert.Equal("00:00:06", .Items(0).SubItems(Position_Convert_Duratiion).Text)
+            Assert.Equal("00:00:06", .Items(0).SubItems(Position_Convert_Duration).Text)
             Assert.Equal("add.amv", .Items(0).SubItems(Position_Convert_OutputFile).Text)
             Assert.True(.Items(0).SubItems(Position_Convert_Checked).Checked)
             Assert.Equal(320, Row(0).Width)
