@@ -116,7 +116,7 @@ Public Class frmFullVideo
             btnStop.Image = My.Resources.btn_stop_Normal
     End Sub
 
-    Private Sub VideoPlayer_Trim_showTime(ByVal sender As Object, ByVal e As System.EventArgs) Handles VideoPlayer1.showTime
+    Private Sub VideoPlayer1_showTime(ByVal sender As Object, ByVal e As System.EventArgs) Handles VideoPlayer1.showTime
         lblTime.Text = VideoPlayer1.CurrentPlayTime
     End Sub
 
@@ -127,7 +127,7 @@ Public Class frmFullVideo
         VideoPlayer1.videoDrag(MacTrackBar1.Value)
     End Sub
 
-    Private Sub VideoPlayer_Trim_showPosition(ByVal sender As Object, ByVal e As System.EventArgs) Handles VideoPlayer1.showPosition
+    Private Sub VideoPlayer1_showPosition(ByVal sender As Object, ByVal e As System.EventArgs) Handles VideoPlayer1.showPosition
         ' The slider moves one step per showPosition event rather than reading the player's
         ' position.
         MacTrackBar1.Value = MacTrackBar1.Value + 1

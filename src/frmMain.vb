@@ -915,7 +915,7 @@ Public Class frmMain
     ''' <summary>
     ''' Recomputes each row's output extension after the profile changes.
     ''' </summary>
-    Public Sub cbbFormat_SelectedIndexChanged()
+    Public Sub ChangeExtNames()
         Dim i As Integer
         With ListView_Convert
             If .Items.Count > 0 Then

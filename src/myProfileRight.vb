@@ -79,9 +79,9 @@ Public Class myProfileRight
             End With
             frmMain.MyProfile1.Visible = False
             Me.Visible = False
-            ' The main form's handler runs last, once MyProfileShow1 already holds the new title,
+            ' The output names change last, once MyProfileShow1 already holds the new title,
             ' index and format.
-            frmMain.cbbFormat_SelectedIndexChanged()
+            frmMain.ChangeExtNames()
         Catch ex As Exception
             Log(ex.ToString, True)
 

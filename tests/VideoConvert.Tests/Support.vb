@@ -112,7 +112,7 @@ Public Module Ui
     ''' <summary>Chooses a profile as the profile chooser does: every row takes its extension.</summary>
     Public Sub ChooseProfile(ByVal index As Integer)
         AppFixture.Main.MyProfileShow1.Index = index
-        AppFixture.Main.cbbFormat_SelectedIndexChanged()
+        AppFixture.Main.ChangeExtNames()
     End Sub
 
     ''' <summary>Clicks Convert, answers the trial note and waits for the batch to end; the output folder is not opened.</summary>
