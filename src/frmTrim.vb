@@ -300,42 +300,22 @@ Public Class frmTrim
             Exit Sub
         End If
 
-        Dim StartTime As String = txtStartTime.Text()
-        Dim EndTime As String = txtEndTime.Text()
-
-        Dim wrEndTime_Hour As Short
-        Dim wrEndTime_Minute As Short
-        Dim wrEndTime_Second As Short
-
-        Dim wrStartTime_Hour As Short
-        Dim wrStartTime_Minute As Short
-        Dim wrStartTime_Second As Short
-
-
-        Dim wrStartTimeParm() = StartTime.Split(":")
-        Dim wrEndTimeParm() = EndTime.Split(":")
+        Dim TimeStart As Long
+        Dim TimeEnd As Long
 
         Try
-            wrStartTime_Hour = wrStartTimeParm(0)
-            wrStartTime_Minute = wrStartTimeParm(1)
-            wrStartTime_Second = wrStartTimeParm(2)
+            TimeStart = getSec(txtStartTime.Text)
         Catch ex As Exception
             Func.myMsgBox(Lang.trimError1, frmConfirmationOKonly._Stly.ErrorImage, 0, 0, False)
             Exit Sub
         End Try
 
         Try
-            wrEndTime_Hour = wrEndTimeParm(0)
-            wrEndTime_Minute = wrEndTimeParm(1)
-            wrEndTime_Second = wrEndTimeParm(2)
+            TimeEnd = getSec(txtEndTime.Text)
         Catch ex As Exception
             Func.myMsgBox(Lang.trimError2, frmConfirmationOKonly._Stly.ErrorImage, 0, 0, False)
             Exit Sub
         End Try
-
-
-        Dim TimeStart As Long = wrStartTime_Hour * 60 * 60 + wrStartTime_Minute * 60 + wrStartTime_Second
-        Dim TimeEnd As Long = wrEndTime_Hour * 60 * 60 + wrEndTime_Minute * 60 + wrEndTime_Second
 
 
         ' The video's length is the upper bound for both new times. The start must be below the
